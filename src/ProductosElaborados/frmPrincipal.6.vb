@@ -1,0 +1,564 @@
+Imports System.Data.OleDb
+Imports System.IO
+
+Namespace ProductosElaborados
+Partial Public Class frmPrincipal
+    Inherits Form
+
+    ''' <summary>
+    ''' Returns True only when the name is empty, meaning the data cannot be saved. With a name,
+    ''' empty optional boxes get defaults: 0 for cost, sale price, tax and description, and 1 for
+    ''' screen position.
+    ''' </summary>
+    Private Function ValidateInput() As Boolean
+        ' Devuelve un valor que indica si alguna de las cajas de texto obligatorias 
+        ' están vacías o necesitan ser formateadas correctamente
+
+        Dim resultado As Boolean = False 'Debe devolver verdadero si hay alguna caja vacía
+
+        ' --- Caja nombre ---
+        '
+        If txt_nombre.Text.Length > 0 Then
+
+            ' --- Caja precio ---
+            '
+            If txt_coste.Text.Length > 0 Then
+            Else
+                ' El precio no tiene valor, ponemos un cero
+                '
+                txt_coste.Text = 0
+            End If
+
+            ' --- Caja de precio de venta ---
+            '
+            If txt_precioventa.Text.Length > 0 Then
+            Else
+                ' El precio no tiene valor, ponemos un cero
+                '
+                txt_precioventa.Text = 0
+            End If
+
+            If txt_impuesto.Text.Length > 0 Then
+            Else
+                ' El impuesto no tiene valor, ponemos un cero
+                '
+                txt_impuesto.Text = 0
+            End If
+
+            If txt_descripcion.Text.Length > 0 Then
+            Else
+                ' La descripción no tiene valor, ponemos un cero
+                '
+                txt_descripcion.Text = 0
+            End If
+
+
+            If txt_posicionpantalla.Text.Length > 0 Then
+            Else
+                ' La posición no tiene valor, ponemos un uno
+                '
+                txt_posicionpantalla.Text = 1
+            End If
+
+        Else
+            Dim rslt As MsgBoxResult = MsgBox(Traduccion(9718), MsgBoxStyle.Information, Traduccion(9801))
+            resultado = True
+
+            ' Establecemos el foco en la caja vacía
+            '
+            txt_nombre.Focus()
+            txt_nombre.BackColor = color_foco
+
+        End If
+
+        ' Establecemos un valor de retorno
+        '
+        ValidateInput = resultado
+    End Function
+
+    Private Sub OnQuantityKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cantidad_ingrediente.KeyPress
+        ' Control de evento pulsación de tecla
+        '
+        e.KeyChar = ValidationHelper.textoNumerico(e.KeyChar, sender, PageIndex)
+
+        ' The check uses the character returned by textoNumerico, so Enter confirms the quantity
+        ' only if that filter passes it through.
+        If (Asc(e.KeyChar) = Keys.Enter) Then
+            aceptarcantidadproducto()
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Hides the navigation and exit buttons so that editing can only end through accept or cancel.
+    ''' </summary>
+    Private Sub EnterEditMode(sender As Object, e As EventArgs) Handles cmdmodificar.Click
+
+        cmdBuscar.Visible = False
+        cmdnuevo.Visible = False
+        cmdmodificar.Visible = False
+        cmdeliminar.Visible = False
+
+        bt_salir.Visible = False
+
+        bt_aceptar.Visible = True
+        bt_cancelar.Visible = True
+
+
+        operationMode = Traduccion(516)
+
+        habilitardatos()
+
+        Panel_ingredientesincluidos.Visible = True
+
+        txt_nombre.Focus()
+
+        ' Si estamos añadiendo un ingrediente que no está incluido en el combinado
+        '
+        Panel_productoselaborados.Visible = False
+        ' The products panel is placed where stoderecha is, the same spot SearchProduct uses for
+        ' Panel_productoselaborados, so the two panels share one position.
+        panel_productos.Visible = True
+        panel_productos.Top = stoderecha.Top
+        panel_productos.Left = stoderecha.Left
+        Panel_productoselaborados.Visible = False
+
+
+        ' Mostramos los productos que no estén elaborados. Es decir, que
+        ' no contengan ningún ingrediente
+        '
+        grid_productosventa.Visible = True
+        grid_ingredientes_incluidos.Enabled = True
+
+
+        Check_mostrarcaja.ForeColor = Color.Black
+        ' An empty filter loads every product. The search box calls the same method with its text.
+        cargarproductos("")
+
+
+    End Sub
+
+    Private Sub RemoveIngredientRow(sender As Object, e As DataGridViewCellEventArgs) Handles grid_ingredientes_incluidos.CellClick
+
+        ' Elimina un producto del combinado
+        '
+
+        If e.RowIndex > -1 Then
+
+
+            ' Only a click on the column named by Traduccion(423) removes an ingredient. A
+            ' RowIndex of -1 is the header and is ignored.
+            If e.ColumnIndex = grid_ingredientes_incluidos.Columns.Item(Traduccion(423)).Index Then
+
+                Dim i As Integer
+                Dim mSQL As String = ""
+
+
+                Dim lUltimaFila As Long = e.RowIndex
+
+                ' Comprobamos que la última fila permanece dentro de los márgenes del grid.
+                ' Es importante comprobar que la fila que se va a seleccionar es inferior
+                ' al número de filas del grid
+                '
+                If lUltimaFila < 0 Or lUltimaFila >= Me.grid_ingredientes_incluidos.Rows.Count Then lUltimaFila = 0
+
+                ' Column 0 holds the ingredient code that, together with the product code,
+                ' identifies the row in tbar_combinados.
+                selectedIngredientId = Me.grid_ingredientes_incluidos.Rows.Item(lUltimaFila).Cells.Item(0).Value.ToString
+
+
+                ' --- Borramos el ingrediente del combinado --- '
+                '
+                i = CInt(lb_codigoproducto.Text)
+
+                mSQL = "DELETE FROM tbar_combinados WHERE tbar_combinados.IdElaborados=" & i & " AND tbar_combinados.EnteroIncluido=" & selectedIngredientId & Traduccion(10054)
+
+
+                Dim varID As Integer = netConnection.GrabacionBD(mSQL)
+
+                ' Borramos la fila actual
+                '
+                grid_ingredientes_incluidos.Rows.RemoveAt(lUltimaFila)
+
+            End If
+
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Product code 1 can never be removed. Other products are not deleted: an update writes -1
+    ''' into the record selected by productCode.
+    ''' </summary>
+    Private Sub DeleteProduct(sender As Object, e As EventArgs) Handles cmdeliminar.Click
+        Dim mSQL As String
+        Dim respuesta As String
+        Dim resp As Boolean
+        mSQL = ""
+        Dim Cuantos As String = ""
+
+        productCode = CInt(lb_codigoproducto.Text)
+        If productCode <> 1 Then
+            resp = True
+            mSQL &= Traduccion(9508) & -1 & Traduccion(8783)
+
+            respuesta = MsgBox(Traduccion(10059) + txt_nombre.Text + Traduccion(10134), MsgBoxStyle.OkCancel)
+            If respuesta = MsgBoxResult.Ok Then
+                Dim lID As Integer = netConnection.Update_BD_Local(Traduccion(5089), mSQL, "", False, Traduccion(9523) & productCode, False, "", "", "", -1)
+            End If
+
+            ' The initial screen is restored whether or not the user confirmed.
+            PantallaInicial()
+
+        Else
+            MsgBox(Traduccion(10163), MsgBoxStyle.OkOnly)
+
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Each Enter handler first resets all box colours, then marks the entered box.
+    ''' </summary>
+    Private Sub HighlightCostBox(sender As Object, e As EventArgs) Handles txt_coste.Enter
+        colorescajatexto()
+        txt_coste.BackColor = color_foco
+    End Sub
+
+    Private Sub HighlightSalePriceBox(sender As Object, e As EventArgs) Handles txt_precioventa.Enter
+        colorescajatexto()
+        txt_precioventa.BackColor = color_foco
+    End Sub
+
+    Private Sub HighlightTaxBox(sender As Object, e As EventArgs) Handles txt_impuesto.Enter
+        colorescajatexto()
+        txt_impuesto.BackColor = color_foco
+    End Sub
+
+    Private Sub HighlightDescriptionBox(sender As Object, e As EventArgs) Handles txt_descripcion.Enter
+        colorescajatexto()
+        txt_descripcion.BackColor = color_foco
+    End Sub
+
+    Private Sub HighlightScreenPositionBox(sender As Object, e As EventArgs) Handles txt_posicionpantalla.Enter
+        colorescajatexto()
+        txt_posicionpantalla.BackColor = color_foco
+    End Sub
+
+    Private Sub HighlightIngredientQuantityBox(sender As Object, e As EventArgs) Handles txt_cantidad_ingrediente.Enter
+        colorescajatexto()
+        txt_cantidad_ingrediente.BackColor = color_foco
+    End Sub
+
+    Private Sub HideDescriptionLabel(sender As Object, e As EventArgs) Handles lb_descripcionnum.Click
+        lb_descripcionnum.Visible = False
+    End Sub
+
+    Private Sub OnEmptyEventOne(sender As Object, e As EventArgs) Handles PictureBox3.Click
+
+    End Sub
+
+    Private Sub HideScreenPositionLabel(sender As Object, e As EventArgs) Handles lb_posicionpant.Click
+        lb_posicionpant.Visible = False
+    End Sub
+
+    Private Sub OnEmptyEventTwo(sender As Object, e As EventArgs) Handles PictureBox4.Click
+
+    End Sub
+
+    ''' <summary>
+    ''' Clearing the shared instance makes the next call to Instance build a new form instead of
+    ''' returning this disposed one.
+    ''' </summary>
+    Private Sub ClearInstanceOnClose(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Al cerrar el formulario vacía la instancia de memoria
+        '
+        formInstance = Nothing
+    End Sub
+
+    Private Sub OnKeyboardButtonClick(sender As Object, e As EventArgs) Handles bt_8.Click, Button24.Click, bt_9.Click, Button25.Click, bt_6.Click, Button26.Click, bt_5.Click, Button27.Click, bt_4.Click, Button28.Click, bt_1.Click, bt_2.Click, bt_3.Click, bt_7.Click, Button32.Click, bt_0.Click, Button33.Click, bt_ce.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click, Button23.Click, Button29.Click, Button30.Click, Button31.Click, Button12.Click, Button8.Click, Button7.Click, Button6.Click, Button18.Click, Button19.Click, Button20.Click
+        EscribirTeclado(sender)
+    End Sub
+
+    Public Sub EscribirTeclado(ByVal tecla As Object)
+        Dim eKeyAscivvkeycode As Integer
+        Dim nomBoton As Button
+        Dim KeyAscini As Char
+
+        If focusedTextBox Is Nothing = False Then
+            ' When the whole text is selected, as OnTextBoxEnter leaves it with SelectAll, the
+            ' first key pressed on the touch keyboard replaces the contents instead of appending
+            ' to them.
+            If focusedTextBox.SelectionLength = focusedTextBox.Text.Length Then
+                focusedTextBox.Text = ""
+            End If
+
+            ' Nos posicionamos al final
+            '
+            focusedTextBox.SelectionStart = focusedTextBox.Text.Length
+
+
+            nomBoton = CType(tecla, Button)
+            ' A tag longer than one character names a special key (backspace or space). Any other
+            ' tag is a single character, checked against the focused box before it is written.
+            If nomBoton.Tag.Length > 1 Then
+                If nomBoton.Tag = Traduccion(2047) Then
+                    eKeyAscivvkeycode = Keys.Back
+                Else
+                    If nomBoton.Tag = Traduccion(1977) Then eKeyAscivvkeycode = Keys.Space
+                End If
+            Else
+                KeyAscini = CChar(nomBoton.Tag)
+
+
+                Select Case focusedTextBox.Name
+
+
+                    ' Cost, sale price, tax and quantity go through textoNumerico, which also gets
+                    ' the box and PageIndex. Description and search go through textoSoloNumeros.
+                    ' Other boxes take the character unchanged.
+                    Case txt_coste.Name, txt_precioventa.Name, txt_impuesto.Name, txt_cantidad_ingrediente.Name
+                        KeyAscini = ValidationHelper.textoNumerico(CChar(nomBoton.Tag), focusedTextBox, PageIndex)
+                    Case txt_descripcion.Name, txt_buscanombre.Name
+                        KeyAscini = ValidationHelper.textoSoloNumeros(CChar(nomBoton.Tag))
+                End Select
+
+                eKeyAscivvkeycode = Asc(KeyAscini)
+
+            End If
+
+            ' Any runtime error while editing the box is skipped until On Error GoTo 0 below.
+            On Error Resume Next
+            If focusedTextBox.ReadOnly = False Then
+
+                ' Backspace removes the last character: "12.5" becomes "12.". On an empty box it
+                ' falls through to the Else branch, which excludes Back, so nothing changes.
+                If eKeyAscivvkeycode = Keys.Back And Len(focusedTextBox.Text) > 0 Then
+                    focusedTextBox.Text = focusedTextBox.Text.Substring(0, Len(focusedTextBox.Text) - 1)
+                Else
+
+                    If eKeyAscivvkeycode <> Keys.Back And eKeyAscivvkeycode <> Keys.Enter Then
+
+                        focusedTextBox.Text = focusedTextBox.Text & Chr(eKeyAscivvkeycode)
+                    End If
+                End If
+            End If
+            On Error GoTo 0
+        End If
+
+
+    End Sub
+
+    Private Sub OnTextBoxEnter(ByVal sender As Object, ByVal e As EventArgs) Handles txt_coste.GotFocus, txt_posicionpantalla.GotFocus, txt_cantidad_ingrediente.GotFocus, txt_precioventa.GotFocus, txt_impuesto.GotFocus, txt_descripcion.GotFocus, txt_nombre.GotFocus
+        focusedTextBox = CType(sender, TextBox)
+        sender.backcolor = ColorHelper.ObtenerColor_Foco
+        sender.SelectAll()
+    End Sub
+    Private Sub OnTextBoxLeave(ByVal sender As Object, ByVal e As EventArgs) Handles txt_coste.LostFocus, txt_posicionpantalla.LostFocus, txt_cantidad_ingrediente.LostFocus, txt_precioventa.LostFocus, txt_impuesto.LostFocus, txt_descripcion.LostFocus, txt_nombre.LostFocus
+        sender.backcolor = ColorHelper.ObtenercolorTextBox
+
+    End Sub
+
+    Private Sub SearchProduct(sender As Object, e As EventArgs) Handles cmdBuscar.Click
+        Dim miFormBuscar As frmBuscar
+        miFormBuscar = New frmBuscar(dbConnection, diskInfo, processorInfo, translationLanguage)
+        ' Product data and ingredients are loaded only when the search dialog closes with OK.
+        If miFormBuscar.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Panel_productoselaborados.Top = stoderecha.Top
+            Panel_productoselaborados.Left = stoderecha.Left
+            selectedProductId = miFormBuscar.Valor
+
+
+            cargardatosdelproducto()
+
+            Panel_ingredientesincluidos.Visible = True
+
+            cargaringredientes()
+        End If
+    End Sub
+
+    Private Sub OnEmptyEventThree(sender As Object, e As EventArgs) Handles PictureBox7.Click
+
+    End Sub
+
+    Private Sub OnEmptyEventFour(sender As Object, e As EventArgs) Handles PictureBox5.Click
+
+    End Sub
+
+    Private Sub OnEmptyEventFive(sender As Object, e As EventArgs) Handles PictureBox12.Click
+
+    End Sub
+    Private Sub OnEmptyEventSix(sender As Object, e As EventArgs) Handles GroupBox2.Enter
+
+    End Sub
+
+    Private Sub OnEmptyEventSeven(sender As Object, e As EventArgs) Handles PictureBox13.Click
+
+    End Sub
+
+    Private Sub OnEmptyEventEight(sender As Object, e As EventArgs) Handles PictureBox1.Click
+
+    End Sub
+
+    Private Sub OnEmptyEventNine(sender As Object, e As EventArgs) Handles PictureBox2.Click
+
+    End Sub
+
+    Private Sub OnEmptyEventTen(sender As Object, e As EventArgs) Handles lb_productoselaborados.Click
+
+    End Sub
+
+    ''' <summary>
+    ''' When both grids are visible, the products grid takes priority and the ingredients grid is
+    ''' not reloaded.
+    ''' </summary>
+    Private Sub OnSearchTextChanged(sender As Object, e As EventArgs)
+        Dim textoabuscar As String
+        textoabuscar = txt_buscanombre.Text
+        If grid_productosventa.Visible = True Then
+            cargarproductos(textoabuscar)
+        ElseIf grid_ingredientes.Visible = True Then
+            cargar_datos_ingredientes(textoabuscar)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Single form instance: the arguments are used only when no form exists yet. Later calls
+    ''' return the existing form and bring it to the front, ignoring the connection and language
+    ''' passed in.
+    ''' </summary>
+    Public Shared ReadOnly Property Instance(ByVal conexion As OleDbConnection, ByVal disco As String, ByVal proc As String, ByVal idiomaTrad As String) As frmPrincipal
+        Get
+            If formInstance Is Nothing Then
+                formInstance = New frmPrincipal(conexion, disco, proc, idiomaTrad)
+            Else
+                formInstance.Activate()
+            End If
+            Return formInstance
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' InitializeComponent must run first so the controls exist before colouring and resizing.
+    ''' After scaling, the current size becomes the new base size.
+    ''' </summary>
+    Public Sub lanzarPrincipal()
+        InitializeComponent()
+        ColorHelper.ColorearFormulario(Me)
+        ResizeHelper.ObtenerDimensiones(baseWidth, baseHeight)
+        ResizeHelper.CambiarTamaño(Me, Me.Width, Me.Height, baseWidth, baseHeight, True)
+        baseWidth = Me.Width
+        baseHeight = Me.Height
+        ApplyTranslation()
+        textForeColor = ColorHelper.Obtenercolorletra
+        color_padre = ColorHelper.ObtenercolorHijo
+        color_resalto = ColorHelper.ObtenerColor_Resalto
+        color_boton = ColorHelper.ObtenercolorFondoBoton
+        color_marcoboton = ColorHelper.ObtenerColor_MarcoBoton
+        color_hijo = ColorHelper.ObtenercolorHijo
+        color_letra = ColorHelper.Obtenercolorletra
+        color_cajatexto = ColorHelper.ObtenercolorTextBox
+        color_foco = ColorHelper.ObtenerColor_Foco
+        color_linea = ColorHelper.ObtenerColor_Barras
+    End Sub
+
+    Private Sub ApplyTranslation()
+        ' Translation is skipped when the language equals Traduccion(776).
+        If translationLanguage <> Traduccion(776) Then
+            translator = New UtilidadesNet.IdiomasNet
+            translator.TraducirFormulario(dbConnection, Me)
+        End If
+    End Sub
+
+    Public Sub AbroConexionInformes()
+        Dim cadenaConexion As String = Traduccion(797) & Application.StartupPath & Traduccion(890)
+        reportConnection = New OleDbConnection(cadenaConexion)
+    End Sub
+
+    Private Sub OpenDatabaseFile()
+        Dim dialogo As New OpenFileDialog
+        dialogo.Title = Traduccion(921)
+        dialogo.InitialDirectory = Traduccion(998)
+        dialogo.Filter = Traduccion(1039)
+        dialogo.FilterIndex = 2
+        dialogo.RestoreDirectory = True
+        If dialogo.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Try
+                Dim fichero As String = dialogo.FileName
+                If fichero.Length > 0 Then
+                    Dim cadenaConexion As String = Traduccion(797) & fichero
+                    dbConnection = New OleDbConnection(cadenaConexion)
+                    ' If Open fails, dbConnection still holds the new unopened connection and no
+                    ' message is shown. Only errors outside this block reach the message below.
+                    Try
+                        dbConnection.Open()
+                    Catch exApertura As Exception
+                    End Try
+                End If
+            Catch ex As Exception
+                MessageBox.Show(Traduccion(1100) & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    Public Function obtenerNombreBD() As String
+        Dim nombre As String = ""
+        ' The name is the file name up to the first Traduccion(1207) separator. When the
+        ' connection string contains either marker, the Database property is used instead.
+        nombre = Split(Path.GetFileName(dbConnection.DataSource), Traduccion(1207))(0)
+        If LCase(dbConnection.ConnectionString).Contains(Traduccion(1210)) Or LCase(dbConnection.ConnectionString).Contains(Traduccion(1219)) Then nombre = dbConnection.Database
+        Return UCase(nombre)
+    End Function
+
+    ''' <summary>
+    ''' Both outputs stay empty when the query returns no row. The connection is opened and closed
+    ''' here.
+    ''' </summary>
+    Public Sub ObtenerDisco_Procesador(ByRef disco As String, ByRef procesador As String)
+        disco = ""
+        procesador = ""
+        Dim cadenaConexion As String = Traduccion(797) & Application.StartupPath & Traduccion(890)
+        Dim conexion As New OleDbConnection(cadenaConexion)
+        conexion.Open()
+        Dim consulta As New UtilidadesNet.ConexionNet(conexion)
+        Dim lector As DataTableReader = consulta.ConsultaBD_DataTableReader(Traduccion(1232))
+        If lector.Read() Then
+            disco = CStr(lector(Traduccion(1293)))
+            procesador = CStr(lector(Traduccion(1304)))
+        End If
+        conexion.Close()
+    End Sub
+
+    Private Sub OnEmptyEventEleven(sender As Object, e As EventArgs) Handles Me.ResizeBegin
+
+    End Sub
+
+    Private Sub OnEmptyEventTwelve(sender As Object, e As EventArgs) Handles Me.ResizeEnd
+
+
+    End Sub
+
+    Private Sub OnEmptyEventThirteen(sender As Object, e As EventArgs) Handles Me.Resize
+
+    End Sub
+
+    Private Sub OnTranslationTimerTick(sender As Object, e As EventArgs) Handles tmrIdiomas.Tick
+        ' The timer disables itself on its first tick, so it fires only once per enable.
+        tmrIdiomas.Enabled = False
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,172 @@
+Imports System.Data.OleDb
+
+Namespace ProductosElaborados
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class frmPrincipal
+    Inherits System.Windows.Forms.Form
+
+    Private DatabaseConnection As UtilidadesNet.ConexionNet
+
+    ''' <summary>
+    ''' This holds only spaces. Any test against it must use the untrimmed text, because trimming
+    ''' either side gives an empty string and the comparison then means something else.
+    ''' </summary>
+    Private Const PlaceholderText As String = "                                                                                                                        "
+
+    Public i_F As Integer
+    Public iUser As Integer
+    Public rutaimagen As String
+    Public ModificarActivado As Boolean
+
+    Public Caja_Usar As TextBox
+
+    Private LastUpdateTicks As Long
+    Private ProductCount As Integer
+    Private ProductFilter As String
+    Private ProductCode As String
+    Private IsEditing As Boolean
+    Private IsNewRecord As Boolean
+    Private IsLoading As Boolean
+    Public ProductoBusqueda As String
+    Private IsValid As Boolean
+    Private FamilyId As Integer
+    Private ProductId As Integer
+    ''' <summary>
+    ''' Shadows hides the inherited Control.ProductName for code in this class, so ProductName here
+    ''' means this field and not the assembly's product name. It starts as Nothing until assigned.
+    ''' </summary>
+    Private Shadows ProductName As String
+    Private IngredientFilter As String
+    Private SearchText As String
+    Private IsIncluded As Boolean
+    Private Quantity As Integer
+    Private SupplierName As String
+    Private SupplierCode As String
+    Private ScreenPosition As Integer
+    Private SelectedRow As Integer
+    Private CategoryId As Integer
+    Private ImageFileName As String
+    Private Description As String
+    Private ItemCount As Integer
+    Private LanguageCode As String
+    Private RowIndex As Integer
+    Private CurrentPath As String
+    Private TaxRate As Double
+    Private ButtonSize As Integer
+
+    ''' <summary>
+    ''' These are WithEvents, so assigning a new panel object moves any Handles-clause handlers to
+    ''' it. Setting the field to Nothing detaches them.
+    ''' </summary>
+    Friend WithEvents objPanel_Familias As PanelTactil2017.ObjetoPanel
+    Friend WithEvents objPanel_productos As PanelTactil2017.ObjetoPanel
+
+    Private ActiveColor As Color
+    Private CurrentUserName As String
+    Private InputBox As TextBox
+    Private ValidationHelper As UtilidadesNet.ComprobacionesNet
+    Private PageIndex As Integer
+    Private PrimaryConnection As OleDbConnection
+    Private SecondaryConnection As OleDbConnection
+
+    Private ResizeHelper As UtilidadesNet.RedimensionarNet
+    Private ColorHelper As UtilidadesNet.ColorearNet
+
+    Private LastSearchText As String
+    Private LastSelectedCode As String
+    ''' <summary>
+    ''' Double stores binary fractions, so a price such as 1.10 is held approximately. Round before
+    ''' comparing two amounts or turning one into text.
+    ''' </summary>
+    Private BasePrice As Double
+    Private SalePrice As Double
+    Private ErrorMessage As String
+    Private WarningMessage As String
+    Private ConfirmationMessage As String
+
+    Private LanguageHelper As UtilidadesNet.IdiomasNet
+
+    ''' <summary>
+    ''' Shadows hides the shared Control.DefaultBackColor and DefaultForeColor. Inside this class
+    ''' these names mean the instance fields, which hold Color.Empty until assigned, not the system
+    ''' defaults.
+    ''' </summary>
+    Private Shadows DefaultBackColor As Color
+    Private Shadows DefaultForeColor As Color
+
+    ''' <summary>
+    ''' Color is a structure, so reading one of these public fields gives a copy. Each one holds
+    ''' Color.Empty until something assigns it.
+    ''' </summary>
+    Public color_padre As Color
+    Public color_resalto As Color
+    Public color_boton As Color
+    Public color_marcoboton As Color
+    Public color_hijo As Color
+    Public color_letra As Color
+    Public color_cajatexto As Color
+    Public color_foco As Color
+    Public color_linea As Color
+
+    ''' <summary>
+    ''' This is Shared, so every frmPrincipal in the process sees the same reference. A second form
+    ''' gets no slot of its own, and whichever form writes last wins.
+    ''' </summary>
+    Private Shared Instance As frmPrincipal
+
+    'Required by the Windows Form Designer
+    Private Components As System.ComponentModel.IContainer
+
+    Friend WithEvents Button33 As System.Windows.Forms.Button
+    Friend WithEvents bt_ce As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button34 As System.Windows.Forms.Button
+    Friend WithEvents Button35 As System.Windows.Forms.Button
+    Friend WithEvents Button36 As System.Windows.Forms.Button
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents Button31 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents cmdBuscar As System.Windows.Forms.Button
+    Friend WithEvents LineaHorizontal1 As LineaHorizontal.LineaHorizontal
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Column objects raise no click events. Clicks on the Eliminar image column arrive through the
+    ''' owning grid's cell events, carrying the column index.
+    ''' </summary>
+    Friend WithEvents Codigo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Nombre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CantidaddeIngredientes As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Cantidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Eliminar As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents BotonAyuda1 As BotonAyuda.BotonAyuda
+    Friend WithEvents lb_textobuscar As System.Windows.Forms.Label
+    Friend WithEvents txt_buscanombre As System.Windows.Forms.TextBox
+End Class
+End Namespace
