@@ -279,7 +279,7 @@ Partial Public Class frmPrincipal
     Private Sub HandleExit(sender As Object, e As EventArgs) Handles bt_salir.Click
 
         ' The shared reference is cleared before closing.
-        Instance = Nothing
+        formInstance = Nothing
         Me.Close()
 
     End Sub

@@ -193,7 +193,7 @@ Partial Public Class frmPrincipal
             If fila < 0 Or fila >= grid_productosventa.Rows.Count Then
                 fila = 0
             End If
-            Dim nombreproducto As String = grid_productosventa.Rows(fila).Cells(1).Value.ToString
+            Dim nombreproducto As String = grid_productosventa.Rows(fila).Cells(2).Value.ToString
             ' The name and code are kept for aceptarcantidadproducto, which adds them as a row of
             ' the included grid.
             ImageFileName = nombreproducto
@@ -256,7 +256,7 @@ Partial Public Class frmPrincipal
             If fila < 0 Or fila >= grid_ingredientes.Rows.Count Then
                 fila = 0
             End If
-            Dim nombreproducto As String = grid_ingredientes.Rows(fila).Cells(1).Value.ToString
+            Dim nombreproducto As String = grid_ingredientes.Rows(fila).Cells(2).Value.ToString
             ImageFileName = nombreproducto
             CategoryId = grid_ingredientes.Rows(fila).Cells(0).Value.ToString
             lb_pregunta.Text = "Introduce la cantidad de " + txt_nombre.Text + " que utiliza " + nombreproducto + " a elaborar." + vbNewLine + "De lo contrario pulsa ACEPTAR para seguir"

@@ -6,8 +6,8 @@ Partial Public Class frmPrincipal
     Inherits Form
 
     ''' <summary>
-    ''' Saves the product shown on the form. UnitName "N" inserts a new product and "E" updates the
-    ''' one whose code is in lb_codigoproducto. With an empty ingredient grid neither mode writes
+    ''' Saves the product shown on the form. UnitName InsertNewRegister inserts a new product and
+    ''' UpdateRegister updates the one whose code is in lb_codigoproducto. With an empty ingredient grid neither mode writes
     ''' anything.
     ''' </summary>
     Private Sub SaveProductClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_aceptar.Click
@@ -21,7 +21,7 @@ Partial Public Class frmPrincipal
             MsgBox("Debe Incluir al menos un ingrediente al producto para poder continuar.")
         Else
 
-            If UnitName = "N" Then
+            If UnitName = InsertNewRegister Then
 
                 ' The save goes ahead only when ValidateInput returns False.
                 If ValidateInput() = False Then
@@ -157,7 +157,7 @@ Partial Public Class frmPrincipal
 
             End If
 
-            If UnitName = "E" Then
+            If UnitName = UpdateRegister Then
 
                 ' Edit mode rewrites only the product fields and the family link. The ingredient
                 ' rows stored for this product are left as they are.

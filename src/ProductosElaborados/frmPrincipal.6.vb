@@ -106,7 +106,7 @@ Partial Public Class frmPrincipal
         bt_cancelar.Visible = True
 
 
-        operationMode = Traduccion(516)
+        UnitName = Traduccion(516)
 
         habilitardatos()
 
@@ -175,7 +175,7 @@ Partial Public Class frmPrincipal
                 mSQL = "DELETE FROM tbar_combinados WHERE tbar_combinados.IdElaborados=" & i & " AND tbar_combinados.EnteroIncluido=" & selectedIngredientId & Traduccion(10054)
 
 
-                Dim varID As Integer = netConnection.GrabacionBD(mSQL)
+                Dim varID As Integer = DatabaseConnection.GrabacionBD(mSQL)
 
                 ' Borramos la fila actual
                 '
@@ -206,7 +206,7 @@ Partial Public Class frmPrincipal
 
             respuesta = MsgBox(Traduccion(10059) + txt_nombre.Text + Traduccion(10134), MsgBoxStyle.OkCancel)
             If respuesta = MsgBoxResult.Ok Then
-                Dim lID As Integer = netConnection.Update_BD_Local(Traduccion(5089), mSQL, "", False, Traduccion(9523) & productCode, False, "", "", "", -1)
+                Dim lID As Integer = DatabaseConnection.Update_BD_Local(Traduccion(5089), mSQL, "", False, Traduccion(9523) & productCode, False, "", "", "", -1)
             End If
 
             ' The initial screen is restored whether or not the user confirmed.
@@ -278,7 +278,7 @@ Partial Public Class frmPrincipal
         formInstance = Nothing
     End Sub
 
-    Private Sub OnKeyboardButtonClick(sender As Object, e As EventArgs) Handles bt_8.Click, Button24.Click, bt_9.Click, Button25.Click, bt_6.Click, Button26.Click, bt_5.Click, Button27.Click, bt_4.Click, Button28.Click, bt_1.Click, bt_2.Click, bt_3.Click, bt_7.Click, Button32.Click, bt_0.Click, Button33.Click, bt_ce.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click, Button23.Click, Button29.Click, Button30.Click, Button31.Click, Button12.Click, Button8.Click, Button7.Click, Button6.Click, Button18.Click, Button19.Click, Button20.Click
+    Private Sub OnKeyboardButtonClick(sender As Object, e As EventArgs) Handles KeypadButton8.Click, Button24.Click, KeypadButton9.Click, Button25.Click, KeypadButton6.Click, Button26.Click, KeypadButton5.Click, Button27.Click, KeypadButton4.Click, Button28.Click, KeypadButton1.Click, KeypadButton2.Click, KeypadButton3.Click, KeypadButton7.Click, Button32.Click, KeypadButton0.Click, Button33.Click, bt_ce.Click, Button11.Click, Button13.Click, Button10.Click, Button14.Click, Button9.Click, Button15.Click, Button16.Click, Button17.Click, Button5.Click, Button2.Click, Button21.Click, Button22.Click, Button34.Click, Button35.Click, Button36.Click, Button23.Click, Button29.Click, Button30.Click, Button31.Click, Button12.Click, Button8.Click, Button7.Click, Button6.Click, Button18.Click, Button19.Click, Button20.Click
         EscribirTeclado(sender)
     End Sub
 
@@ -287,17 +287,17 @@ Partial Public Class frmPrincipal
         Dim nomBoton As Button
         Dim KeyAscini As Char
 
-        If focusedTextBox Is Nothing = False Then
+        If Caja_Usar Is Nothing = False Then
             ' When the whole text is selected, as OnTextBoxEnter leaves it with SelectAll, the
             ' first key pressed on the touch keyboard replaces the contents instead of appending
             ' to them.
-            If focusedTextBox.SelectionLength = focusedTextBox.Text.Length Then
-                focusedTextBox.Text = ""
+            If Caja_Usar.SelectionLength = Caja_Usar.Text.Length Then
+                Caja_Usar.Text = ""
             End If
 
             ' Nos posicionamos al final
             '
-            focusedTextBox.SelectionStart = focusedTextBox.Text.Length
+            Caja_Usar.SelectionStart = Caja_Usar.Text.Length
 
 
             nomBoton = CType(tecla, Button)
@@ -313,14 +313,14 @@ Partial Public Class frmPrincipal
                 KeyAscini = CChar(nomBoton.Tag)
 
 
-                Select Case focusedTextBox.Name
+                Select Case Caja_Usar.Name
 
 
                     ' Cost, sale price, tax and quantity go through textoNumerico, which also gets
                     ' the box and PageIndex. Description and search go through textoSoloNumeros.
                     ' Other boxes take the character unchanged.
                     Case txt_coste.Name, txt_precioventa.Name, txt_impuesto.Name, txt_cantidad_ingrediente.Name
-                        KeyAscini = ValidationHelper.textoNumerico(CChar(nomBoton.Tag), focusedTextBox, PageIndex)
+                        KeyAscini = ValidationHelper.textoNumerico(CChar(nomBoton.Tag), Caja_Usar, PageIndex)
                     Case txt_descripcion.Name, txt_buscanombre.Name
                         KeyAscini = ValidationHelper.textoSoloNumeros(CChar(nomBoton.Tag))
                 End Select
@@ -331,17 +331,17 @@ Partial Public Class frmPrincipal
 
             ' Any runtime error while editing the box is skipped until On Error GoTo 0 below.
             On Error Resume Next
-            If focusedTextBox.ReadOnly = False Then
+            If Caja_Usar.ReadOnly = False Then
 
                 ' Backspace removes the last character: "12.5" becomes "12.". On an empty box it
                 ' falls through to the Else branch, which excludes Back, so nothing changes.
-                If eKeyAscivvkeycode = Keys.Back And Len(focusedTextBox.Text) > 0 Then
-                    focusedTextBox.Text = focusedTextBox.Text.Substring(0, Len(focusedTextBox.Text) - 1)
+                If eKeyAscivvkeycode = Keys.Back And Len(Caja_Usar.Text) > 0 Then
+                    Caja_Usar.Text = Caja_Usar.Text.Substring(0, Len(Caja_Usar.Text) - 1)
                 Else
 
                     If eKeyAscivvkeycode <> Keys.Back And eKeyAscivvkeycode <> Keys.Enter Then
 
-                        focusedTextBox.Text = focusedTextBox.Text & Chr(eKeyAscivvkeycode)
+                        Caja_Usar.Text = Caja_Usar.Text & Chr(eKeyAscivvkeycode)
                     End If
                 End If
             End If
@@ -352,7 +352,7 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub OnTextBoxEnter(ByVal sender As Object, ByVal e As EventArgs) Handles txt_coste.GotFocus, txt_posicionpantalla.GotFocus, txt_cantidad_ingrediente.GotFocus, txt_precioventa.GotFocus, txt_impuesto.GotFocus, txt_descripcion.GotFocus, txt_nombre.GotFocus
-        focusedTextBox = CType(sender, TextBox)
+        Caja_Usar = CType(sender, TextBox)
         sender.backcolor = ColorHelper.ObtenerColor_Foco
         sender.SelectAll()
     End Sub
@@ -363,18 +363,19 @@ Partial Public Class frmPrincipal
 
     Private Sub SearchProduct(sender As Object, e As EventArgs) Handles cmdBuscar.Click
         Dim miFormBuscar As frmBuscar
-        miFormBuscar = New frmBuscar(dbConnection, diskInfo, processorInfo, translationLanguage)
+        miFormBuscar = New frmBuscar(PrimaryConnection, LastSearchText, LastSelectedCode, ErrorMessage)
         ' Product data and ingredients are loaded only when the search dialog closes with OK.
         If miFormBuscar.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Panel_productoselaborados.Top = stoderecha.Top
             Panel_productoselaborados.Left = stoderecha.Left
-            selectedProductId = miFormBuscar.Valor
+            SelectedRow = miFormBuscar.Valor
 
 
             cargardatosdelproducto()
 
             Panel_ingredientesincluidos.Visible = True
 
+            grid_ingredientes_incluidos.Rows.Clear()
             cargaringredientes()
         End If
     End Sub
@@ -414,7 +415,7 @@ Partial Public Class frmPrincipal
     ''' When both grids are visible, the products grid takes priority and the ingredients grid is
     ''' not reloaded.
     ''' </summary>
-    Private Sub OnSearchTextChanged(sender As Object, e As EventArgs)
+    Private Sub OnSearchTextChanged(sender As Object, e As EventArgs) Handles txt_buscanombre.TextChanged
         Dim textoabuscar As String
         textoabuscar = txt_buscanombre.Text
         If grid_productosventa.Visible = True Then
@@ -452,7 +453,7 @@ Partial Public Class frmPrincipal
         baseWidth = Me.Width
         baseHeight = Me.Height
         ApplyTranslation()
-        textForeColor = ColorHelper.Obtenercolorletra
+        DefaultForeColor = ColorHelper.Obtenercolorletra
         color_padre = ColorHelper.ObtenercolorHijo
         color_resalto = ColorHelper.ObtenerColor_Resalto
         color_boton = ColorHelper.ObtenercolorFondoBoton
@@ -466,15 +467,15 @@ Partial Public Class frmPrincipal
 
     Private Sub ApplyTranslation()
         ' Translation is skipped when the language equals Traduccion(776).
-        If translationLanguage <> Traduccion(776) Then
-            translator = New UtilidadesNet.IdiomasNet
-            translator.TraducirFormulario(dbConnection, Me)
+        If ErrorMessage <> Traduccion(776) Then
+            LanguageHelper = New UtilidadesNet.IdiomasNet
+            LanguageHelper.TraducirFormulario(PrimaryConnection, Me)
         End If
     End Sub
 
     Public Sub AbroConexionInformes()
         Dim cadenaConexion As String = Traduccion(797) & Application.StartupPath & Traduccion(890)
-        reportConnection = New OleDbConnection(cadenaConexion)
+        SecondaryConnection = New OleDbConnection(cadenaConexion)
     End Sub
 
     Private Sub OpenDatabaseFile()
@@ -489,11 +490,11 @@ Partial Public Class frmPrincipal
                 Dim fichero As String = dialogo.FileName
                 If fichero.Length > 0 Then
                     Dim cadenaConexion As String = Traduccion(797) & fichero
-                    dbConnection = New OleDbConnection(cadenaConexion)
-                    ' If Open fails, dbConnection still holds the new unopened connection and no
+                    PrimaryConnection = New OleDbConnection(cadenaConexion)
+                    ' If Open fails, PrimaryConnection still holds the new unopened connection and no
                     ' message is shown. Only errors outside this block reach the message below.
                     Try
-                        dbConnection.Open()
+                        PrimaryConnection.Open()
                     Catch exApertura As Exception
                     End Try
                 End If
@@ -507,8 +508,8 @@ Partial Public Class frmPrincipal
         Dim nombre As String = ""
         ' The name is the file name up to the first Traduccion(1207) separator. When the
         ' connection string contains either marker, the Database property is used instead.
-        nombre = Split(Path.GetFileName(dbConnection.DataSource), Traduccion(1207))(0)
-        If LCase(dbConnection.ConnectionString).Contains(Traduccion(1210)) Or LCase(dbConnection.ConnectionString).Contains(Traduccion(1219)) Then nombre = dbConnection.Database
+        nombre = Split(Path.GetFileName(PrimaryConnection.DataSource), Traduccion(1207))(0)
+        If LCase(PrimaryConnection.ConnectionString).Contains(Traduccion(1210)) Or LCase(PrimaryConnection.ConnectionString).Contains(Traduccion(1219)) Then nombre = PrimaryConnection.Database
         Return UCase(nombre)
     End Function
 

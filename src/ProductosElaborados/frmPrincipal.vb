@@ -53,6 +53,9 @@ Partial Public Class frmPrincipal
     Private CurrentPath As String
     Private TaxRate As Double
     Private ButtonSize As Integer
+    Private baseWidth As Integer
+    Private baseHeight As Integer
+    Private selectedIngredientId As String
 
     ''' <summary>
     ''' These are WithEvents, so assigning a new panel object moves any Handles-clause handlers to
@@ -112,7 +115,7 @@ Partial Public Class frmPrincipal
     ''' This is Shared, so every frmPrincipal in the process sees the same reference. A second form
     ''' gets no slot of its own, and whichever form writes last wins.
     ''' </summary>
-    Private Shared Instance As frmPrincipal
+    Private Shared formInstance As frmPrincipal
 
     'Required by the Windows Form Designer
     Private Components As System.ComponentModel.IContainer
