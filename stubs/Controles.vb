@@ -282,7 +282,7 @@ Namespace BotonAyuda
 
         Protected Overrides Sub OnClick(e As EventArgs)
             MyBase.OnClick(e)
-            Process.Start(WebAyuda)
+            Process.Start("xdg-open", WebAyuda)
         End Sub
 
     End Class
