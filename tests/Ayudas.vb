@@ -112,6 +112,10 @@ Public Module Datos
         Return grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(2).Value.ToString() = nombre).Index
     End Function
 
+    Public Function Columna(ByVal grid As DataGridView, ByVal indice As Integer) As IEnumerable(Of Object)
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(indice).Value)
+    End Function
+
     Public Function Familias(ByVal f As frmPrincipal) As List(Of PanelTactil2017.ObjetoPanel)
         Dim lista As New List(Of PanelTactil2017.ObjetoPanel)
         Dim pendientes As New Queue(Of Control)({f.PanelTactil_familias})

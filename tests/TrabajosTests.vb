@@ -10,7 +10,7 @@ Public Class TrabajosTests
             Assert.Equal(1, f.grid_productoselaborados.Rows.Count)
             Assert.Equal("Bizcocho", f.txt_nombre.Text)
             Assert.Equal("12", f.txt_precioventa.Text)
-            Assert.Equal({"Harina", "Huevos"}, f.grid_ingredientes_incluidos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value))
+            Assert.Equal({"Harina", "Huevos"}, Columna(f.grid_ingredientes_incluidos, 1))
             Assert.Equal(2, f.List_zonas.Items.Count)
             Assert.Equal(2, f.List_zonas.SelectedValue)
             Assert.Equal("Postres", f.lb_nombrefamilias.Text)
@@ -32,7 +32,7 @@ Public Class TrabajosTests
             Assert.Equal(1, f.List_zonas.SelectedValue)
             Assert.Equal(Color.Red.ToArgb(), f.Bt_color.BackColor.ToArgb())
             Assert.Equal("Postres", f.lb_nombrefamilias.Text)
-            Assert.Equal({"Leche", "Nata"}, f.grid_ingredientes_incluidos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value))
+            Assert.Equal({"Leche", "Nata"}, Columna(f.grid_ingredientes_incluidos, 1))
         Finally
             Cerrar(f)
         End Try
@@ -58,8 +58,13 @@ Public Class TrabajosTests
             Dim filas = Consultar("SELECT Cod_ingrediente, Cantidad FROM Ingredientes_Producto_Elaborado WHERE cod_producto = 8 ORDER BY Cod_ingrediente")
             Assert.Equal({"4:4", "5:2"}, filas.Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1)))
             Assert.Equal(3, Consultar("SELECT cod_familia FROM pro_relfamilia WHERE Cod_producto = 8").Rows(0)(0))
-            Assert.Equal({"Bizcocho", "Tarta"}, f.grid_productoselaborados.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value))
+            Assert.Equal({"Bizcocho", "Tarta"}, Columna(f.grid_productoselaborados, 1))
             Assert.True(f.cmdnuevo.Visible)
+
+            PulsarCelda(f.grid_productoselaborados, 1)
+            Assert.Equal({"Tarta", "15", "Cocina"}, {f.txt_nombre.Text, f.txt_precioventa.Text, f.lb_nombrefamilias.Text})
+            Assert.Equal(f.List_zonas.SelectedValue, producto("Cod_zona"))
+            Assert.Equal({"Leche", "Nata"}, Columna(f.grid_ingredientes_incluidos, 1))
         Finally
             Cerrar(f)
         End Try
@@ -99,7 +104,7 @@ Public Class TrabajosTests
             Assert.False(f.grid_productosventa.Visible)
             Assert.Equal(4, f.grid_ingredientes.Rows.Count)
             f.txt_buscanombre.Text = "producto LIKE 'H%'"
-            Assert.Equal({"Harina", "Huevos"}, f.grid_ingredientes.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value))
+            Assert.Equal({"Harina", "Huevos"}, Columna(f.grid_ingredientes, 2))
             Pulsar(f.bt_productos)
             Assert.True(f.grid_productosventa.Visible)
             Assert.Equal(5, f.grid_productosventa.Rows.Count)
@@ -112,6 +117,8 @@ Public Class TrabajosTests
     Public Sub BuscarCargaElProductoElegido()
         Dim f = Abrir(Flan)
         Try
+            ConModal(Sub() Pulsar(f.cmdBuscar), Sub(modal) CType(modal, frmBuscar).bt_cancelar.PerformClick())
+            Assert.Equal("Bizcocho", f.txt_nombre.Text)
             ConModal(Sub() Pulsar(f.cmdBuscar),
                      Sub(modal)
                          Dim buscar As frmBuscar = modal
@@ -121,7 +128,7 @@ Public Class TrabajosTests
                          buscar.bt_aceptar.PerformClick()
                      End Sub)
             Assert.Equal("Flan", f.txt_nombre.Text)
-            Assert.Equal({"Leche", "Nata"}, f.grid_ingredientes_incluidos.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value))
+            Assert.Equal({"Leche", "Nata"}, Columna(f.grid_ingredientes_incluidos, 1))
         Finally
             Cerrar(f)
         End Try
