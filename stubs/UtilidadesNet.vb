@@ -22,11 +22,18 @@ Namespace UtilidadesNet
             Return New ConexionNet(conexion)
         End Function
 
-        ''' <summary>A query that fails gives an empty table, and its error goes to standard error.</summary>
         Public Function ConsultaBD_DataTable(ByVal sql As String) As DataTable
+            Return ConsultaBD_DataTable(sql, New Dictionary(Of String, Object))
+        End Function
+
+        ''' <summary>A query that fails gives an empty table, and its error goes to standard error.</summary>
+        Friend Function ConsultaBD_DataTable(ByVal sql As String, ByVal parametros As Dictionary(Of String, Object)) As DataTable
             Dim tabla As New DataTable
             Try
                 Using adaptador As New SqliteDataAdapter(sql, _conexion.Sqlite)
+                    For Each parametro In parametros
+                        adaptador.SelectCommand.Parameters.AddWithValue(parametro.Key, parametro.Value)
+                    Next
                     adaptador.Fill(tabla)
                 End Using
             Catch ex As Exception
@@ -153,18 +160,9 @@ Namespace UtilidadesNet
         Private ReadOnly Colores As DataRow
 
         Public Sub New(ByVal conexion As OleDbConnection, ByVal disco As String, ByVal procesador As String, ByVal formulario As String)
-            Using comando As New SqliteCommand("SELECT * FROM Colores WHERE formulario = @formulario", conexion.Sqlite)
-                comando.Parameters.AddWithValue("@formulario", formulario)
-                Dim tabla As New DataTable
-                Try
-                    Using adaptador As New SqliteDataAdapter(comando)
-                        adaptador.Fill(tabla)
-                    End Using
-                Catch ex As SqliteException
-                    Console.Error.WriteLine("ColorearNet: " & ex.Message)
-                End Try
-                If tabla.Rows.Count > 0 Then Colores = tabla.Rows(0)
-            End Using
+            Dim tabla As DataTable = New ConexionNet(conexion).ConsultaBD_DataTable("SELECT * FROM Colores WHERE formulario = @formulario",
+                New Dictionary(Of String, Object) From {{"@formulario", formulario}})
+            If tabla.Rows.Count > 0 Then Colores = tabla.Rows(0)
         End Sub
 
         Private Function Leer(ByVal columna As String) As Color
@@ -238,21 +236,12 @@ Namespace UtilidadesNet
         Public Sub ObtenerDimensiones(ByRef ancho As Integer, ByRef alto As Integer)
             ancho = 0
             alto = 0
-            Using comando As New SqliteCommand("SELECT ancho, alto FROM Dimensiones WHERE disco = @disco AND procesador = @procesador", Conexion.Sqlite)
-                comando.Parameters.AddWithValue("@disco", Disco)
-                comando.Parameters.AddWithValue("@procesador", Procesador)
-                Try
-                    If Conexion.State <> ConnectionState.Open Then Conexion.Open()
-                    Using lector As SqliteDataReader = comando.ExecuteReader()
-                        If lector.Read() Then
-                            ancho = CInt(lector("ancho"))
-                            alto = CInt(lector("alto"))
-                        End If
-                    End Using
-                Catch ex As SqliteException
-                    Console.Error.WriteLine("RedimensionarNet: " & ex.Message)
-                End Try
-            End Using
+            Dim tabla As DataTable = New ConexionNet(Conexion).ConsultaBD_DataTable("SELECT ancho, alto FROM Dimensiones WHERE disco = @disco AND procesador = @procesador",
+                New Dictionary(Of String, Object) From {{"@disco", Disco}, {"@procesador", Procesador}})
+            If tabla.Rows.Count > 0 Then
+                ancho = CInt(tabla.Rows(0)("ancho"))
+                alto = CInt(tabla.Rows(0)("alto"))
+            End If
         End Sub
 
         ''' <summary>Scales the form's controls, and their fonts when asked, from the base size to the size given.</summary>
