@@ -103,10 +103,18 @@ Public Class TrabajosTests
             Assert.True(f.grid_ingredientes.Visible)
             Assert.False(f.grid_productosventa.Visible)
             Assert.Equal(4, f.grid_ingredientes.Rows.Count)
-            f.txt_buscanombre.Text = "producto LIKE 'H%'"
-            Assert.Equal({"Harina", "Huevos"}, Columna(f.grid_ingredientes, 2))
+            f.txt_buscanombre.Text = "ar"
+            Assert.Equal({"Harina", "Azúcar"}, Columna(f.grid_ingredientes, 2))
+            f.txt_buscanombre.Text = "4"
+            Assert.Equal({"Leche"}, Columna(f.grid_ingredientes, 2))
             Pulsar(f.bt_productos)
             Assert.True(f.grid_productosventa.Visible)
+            Assert.Equal(5, f.grid_productosventa.Rows.Count)
+            f.txt_buscanombre.Text = "h"
+            Assert.Equal({"Harina", "Huevos", "Leche"}, Columna(f.grid_productosventa, 2))
+            f.txt_buscanombre.Text = "5"
+            Assert.Equal({"Nata"}, Columna(f.grid_productosventa, 2))
+            f.txt_buscanombre.Text = ""
             Assert.Equal(5, f.grid_productosventa.Rows.Count)
         Finally
             Cerrar(f)

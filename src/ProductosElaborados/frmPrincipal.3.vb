@@ -78,7 +78,7 @@ Partial Public Class frmPrincipal
         End While
     End Sub
 
-    Sub cargarproductos(Optional ByVal filtro As String = "")
+    Sub cargarproductos(Optional ByVal filtro As String = "", Optional ByVal texto As String = "")
         grid_productosventa.Visible = True
         grid_ingredientes.Visible = False
         Dim sql As String = "SELECT   " + campo_precioventa + " as 'Precio','mostrar' = " + CStr(CInt(True)) + ", producto as 'Producto', imagen as Tipo , """" as 'Sel' from " + TablaBd + " WHERE " + campo_mostrarcaja + "  = " & 0 & strand_sindefinir
@@ -87,6 +87,7 @@ Partial Public Class frmPrincipal
 
 
         Dim adapter = New OleDbDataAdapter(sql, PrimaryConnection)
+        adapter.SelectCommand.Parameters.AddWithValue("@texto", texto)
         Dim Dataset = New DataSet()
 
         Dim items As Integer = adapter.Fill(Dataset, "Datos")
@@ -105,7 +106,7 @@ Partial Public Class frmPrincipal
         grid_productosventa.Top = alturagrid.Top : grid_productosventa.Left = alturagrid.Left
     End Sub
 
-    Sub cargar_datos_ingredientes(Optional ByVal filtro As String = "")
+    Sub cargar_datos_ingredientes(Optional ByVal filtro As String = "", Optional ByVal texto As String = "")
         grid_productosventa.Visible = False
         grid_ingredientes.Visible = True
         grid_ingredientes.Top = alturagrid.Top : grid_ingredientes.Left = alturagrid.Left
@@ -115,6 +116,7 @@ Partial Public Class frmPrincipal
         If Not String.IsNullOrEmpty(filtro) Then : sql = sql + " AND (" & filtro & ")" : End If
         'mostrarcaja
         Dim adapter = New OleDbDataAdapter(sql, PrimaryConnection)
+        adapter.SelectCommand.Parameters.AddWithValue("@texto", texto)
         Dim Dataset = New DataSet()
         Dim items As Integer = adapter.Fill(Dataset, "Datos")
 

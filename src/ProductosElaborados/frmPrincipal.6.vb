@@ -133,7 +133,7 @@ Partial Public Class frmPrincipal
 
 
         Check_mostrarcaja.ForeColor = Color.Black
-        ' An empty filter loads every product. The search box calls the same method with its text.
+        ' An empty filter loads every product. The search box calls the same method with a condition on its text.
         cargarproductos("")
 
 
@@ -418,10 +418,12 @@ Partial Public Class frmPrincipal
     Private Sub OnSearchTextChanged(sender As Object, e As EventArgs) Handles txt_buscanombre.TextChanged
         Dim textoabuscar As String
         textoabuscar = txt_buscanombre.Text
+        ' A candidate whose code is the text, or whose name holds it; an empty box lists them all.
+        Dim filtro As String = IIf(textoabuscar = "", "", campo_precioventa & " = @texto OR producto LIKE '%' || @texto || '%'")
         If grid_productosventa.Visible = True Then
-            cargarproductos(textoabuscar)
+            cargarproductos(filtro, textoabuscar)
         ElseIf grid_ingredientes.Visible = True Then
-            cargar_datos_ingredientes(textoabuscar)
+            cargar_datos_ingredientes(filtro, textoabuscar)
         End If
     End Sub
 
