@@ -33,6 +33,9 @@ Public Class TrabajosTests
             Assert.Equal(Color.Red.ToArgb(), f.Bt_color.BackColor.ToArgb())
             Assert.Equal("Postres", f.lb_nombrefamilias.Text)
             Assert.Equal({"Leche", "Nata"}, Columna(f.grid_ingredientes_incluidos, 1))
+            Ejecutar("DELETE FROM pro_relfamilia WHERE Cod_producto = 7")
+            PulsarCelda(f.grid_productoselaborados, 0)
+            Assert.Equal("SIN FAMILIA DEFINIDA", f.lb_nombrefamilias.Text)
         Finally
             Cerrar(f)
         End Try

@@ -69,8 +69,7 @@ SELECT cod_producto AS cod_elaborado, Cod_ingrediente AS cod_ingrediente, Cantid
 FROM Ingredientes_Producto_Elaborado;
 
 CREATE VIEW Secciones AS
-SELECT pro_relfamilia.Cod_producto AS IDSeccion, familias.nombre_familia AS Seccion
-FROM pro_relfamilia INNER JOIN familias ON familias.cod_familia = pro_relfamilia.cod_familia;
+SELECT cod_familia AS IDSeccion, nombre_familia AS Seccion FROM familias;
 
 CREATE VIEW tbar_combinados AS
 SELECT cod_producto AS IdElaborados, Cod_ingrediente AS EnteroIncluido FROM Ingredientes_Producto_Elaborado;

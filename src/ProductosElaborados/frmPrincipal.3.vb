@@ -65,10 +65,13 @@ Partial Public Class frmPrincipal
                 On Error Resume Next
                 On Error GoTo 0
             End If
-            Dim sql3 As String = "SELECT *FROM  Secciones WHERE IDSeccion =" & SelectedRow
+            ' The section is the family that pro_relfamilia links to the product.
+            Dim sql3 As String = "SELECT *FROM  Secciones WHERE IDSeccion = (SELECT cod_familia FROM pro_relfamilia WHERE " & campocod_producto & " = " & SelectedRow & ")"
             Dim h_secciones As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader(sql3)
             If h_secciones.Read Then
                 lb_nombrefamilias.Text = IIf(IsDBNull(h_secciones("Seccion")), "SIN FAMILIA DEFINIDA", h_secciones("Seccion"))
+            Else
+                lb_nombrefamilias.Text = "SIN FAMILIA DEFINIDA"
             End If
             h_secciones.Close()
 
