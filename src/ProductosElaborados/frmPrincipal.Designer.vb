@@ -1150,8 +1150,8 @@ Partial Class frmPrincipal
         Me.Button26.Name = "Button26"
         Me.Button26.Size = New System.Drawing.Size(60, 60)
         Me.Button26.TabIndex = 303
-        Me.Button26.Tag = "L"
-        Me.Button26.Text = "L"
+        Me.Button26.Tag = "D"
+        Me.Button26.Text = "D"
         Me.Button26.UseVisualStyleBackColor = True
         'KeypadButton5
         Me.KeypadButton5.FlatStyle = System.Windows.Forms.FlatStyle.Flat
