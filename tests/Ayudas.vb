@@ -117,11 +117,16 @@ Public Module Datos
     End Function
 
     Public Function Familias(ByVal f As frmPrincipal) As List(Of PanelTactil2017.ObjetoPanel)
-        Dim lista As New List(Of PanelTactil2017.ObjetoPanel)
-        Dim pendientes As New Queue(Of Control)({f.PanelTactil_familias})
+        Return Descendientes(f.PanelTactil_familias).OfType(Of PanelTactil2017.ObjetoPanel).ToList()
+    End Function
+
+    Public Function Descendientes(ByVal control As Control) As List(Of Control)
+        Dim lista As New List(Of Control)
+        Dim pendientes As New Queue(Of Control)({control})
         While pendientes.Count > 0
             For Each hijo As Control In pendientes.Dequeue().Controls
-                If TypeOf hijo Is PanelTactil2017.ObjetoPanel Then lista.Add(hijo) Else pendientes.Enqueue(hijo)
+                lista.Add(hijo)
+                pendientes.Enqueue(hijo)
             Next
         End While
         Return lista

@@ -52,6 +52,32 @@ Public Class ReglasTests
             Assert.Equal(50.1, f.getTamFile(fichero))
             Assert.False(Invocar(f, "IsImageSizeValid", fichero))
             Assert.Equal(0.0, f.getTamFile(fichero & ".no"))
+
+            ' The dialog opens on its first filter, jpg, which lists the program folder's jpg files.
+            ' The file chosen is forgotten by Cancelar, and the next product is saved without it.
+            Dim jpg = Path.Combine(Application.StartupPath, "PRUEBA.JPG")
+            Using imagen As New Bitmap(4, 4)
+                imagen.Save(jpg, Imaging.ImageFormat.Jpeg)
+            End Using
+            Pulsar(f.cmdnuevo)
+            ConModal(Sub() Invocar(f.pic_imagen, "OnClick", EventArgs.Empty),
+                     Sub(dialogo)
+                         Application.DoEvents()
+                         Dim vista = Descendientes(dialogo).OfType(Of ListView).First()
+                         Dim elegido = vista.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.Text = "PRUEBA.JPG")
+                         If elegido Is Nothing Then
+                             dialogo.Close()
+                         Else
+                             elegido.Selected = True
+                             CType(dialogo.AcceptButton, Button).PerformClick()
+                         End If
+                     End Sub)
+            File.Delete(jpg)
+            Assert.Equal(jpg, f.pic_imagen.Tag)
+            Pulsar(f.bt_cancelar)
+            NuevoConIngrediente(f, "Sopa", "Leche", "1")
+            Pulsar(f.bt_aceptar)
+            Assert.Equal("Sin_foto.jpg", Consultar("SELECT FichImagen FROM Productos WHERE Codigo = 8").Rows(0)(0))
         Finally
             File.Delete(fichero)
             Cerrar(f)

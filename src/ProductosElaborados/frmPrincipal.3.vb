@@ -52,6 +52,7 @@ Partial Public Class frmPrincipal
             End If
 
             'Imagen del producto
+            QuitarImagen()
             If Not IsDBNull(Coneccion("imagen")) Then
                 If Coneccion("imagen").ToString.Length > 0 Then
                     If File.Exists(Application.StartupPath & carpetaimagenes & Coneccion("imagen")) Then
@@ -79,6 +80,16 @@ Partial Public Class frmPrincipal
             List_zonas.SelectedValue = posiciondelproducto
 
         End While
+    End Sub
+
+    ''' <summary>
+    ''' Empties the picture box, releases the image that it held, with its file, and forgets the
+    ''' file chosen for it, so that the next product saved doesn't take it.
+    ''' </summary>
+    Sub QuitarImagen()
+        If pic_imagen.Image IsNot Nothing Then pic_imagen.Image.Dispose()
+        pic_imagen.Image = Nothing
+        pic_imagen.Tag = ""
     End Sub
 
     Sub cargarproductos(Optional ByVal filtro As String = "", Optional ByVal texto As String = "")

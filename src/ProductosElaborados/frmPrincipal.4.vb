@@ -278,7 +278,7 @@ Partial Public Class frmPrincipal
 
         openFileDlg.Title = "Elige el archivo de la imagen"
         openFileDlg.InitialDirectory = Application.StartupPath
-        openFileDlg.Filter = "jpg (*.JPG)|*.TIFF|png (*.PNG)|*.PNG|gif (*.GIF)|*.GIF"
+        openFileDlg.Filter = "jpg (*.JPG)|*.JPG|png (*.PNG)|*.PNG|gif (*.GIF)|*.GIF"
         openFileDlg.FilterIndex = 1
         openFileDlg.RestoreDirectory = True
         If openFileDlg.ShowDialog() = DialogResult.OK Then

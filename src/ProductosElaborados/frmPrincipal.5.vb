@@ -45,6 +45,7 @@ Partial Public Class frmPrincipal
                     Else
                         On Error Resume Next
 
+                        QuitarImagen()
                         pic_imagen.Image = Bitmap.FromFile(Application.StartupPath & sin_foto)
                         rutaimagen = pic_imagen.Tag
                         nombre_imagen = Path.GetFileName(rutaimagen)
@@ -178,6 +179,7 @@ Partial Public Class frmPrincipal
                 Else
                     On Error Resume Next
 
+                    QuitarImagen()
                     pic_imagen.Image = Bitmap.FromFile(Application.StartupPath & sin_foto)
                     rutaimagen = pic_imagen.Tag
                     nombre_imagen = Path.GetFileName(rutaimagen)
