@@ -50,13 +50,14 @@ Public Class TrabajosTests
             PulsarCelda(f.grid_ingredientes, Fila(f.grid_ingredientes, "Leche"))
             f.txt_cantidad_ingrediente.Text = "4"
             Pulsar(f.bt_aceptarcantidad)
-            f.txt_precioventa.Text = "15"
+            f.txt_precioventa.Text = "15,25"
             Familias(f).First(Function(o) o.TextoLabel = "Cocina").Boton.PerformClick()
             Pulsar(f.bt_aceptar)
 
             Dim producto = Consultar("SELECT * FROM Productos WHERE Codigo = 8").Rows(0)
             Assert.Equal("Tarta", producto("Nombre_boton"))
-            Assert.Equal("15", producto("PrecioVenta"))
+            Assert.Equal("15,25", producto("PrecioVenta"))
+            Assert.Equal(15.25 - 3.5, CDbl(producto("Beneficio")))
             Assert.Equal(1, producto("Tipo_Producto"))
             Dim filas = Consultar("SELECT Cod_ingrediente, Cantidad FROM Ingredientes_Producto_Elaborado WHERE cod_producto = 8 ORDER BY Cod_ingrediente")
             Assert.Equal({"4:4", "5:2"}, filas.Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1)))
@@ -65,7 +66,7 @@ Public Class TrabajosTests
             Assert.True(f.cmdnuevo.Visible)
 
             PulsarCelda(f.grid_productoselaborados, 1)
-            Assert.Equal({"Tarta", "15", "Cocina"}, {f.txt_nombre.Text, f.txt_precioventa.Text, f.lb_nombrefamilias.Text})
+            Assert.Equal({"Tarta", "15,25", "Cocina"}, {f.txt_nombre.Text, f.txt_precioventa.Text, f.lb_nombrefamilias.Text})
             Assert.Equal(f.List_zonas.SelectedValue, producto("Cod_zona"))
             Assert.Equal({"Leche", "Nata"}, Columna(f.grid_ingredientes_incluidos, 1))
         Finally

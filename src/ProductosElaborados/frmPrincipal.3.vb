@@ -310,7 +310,7 @@ Partial Public Class frmPrincipal
                 e.Handled = False
             ElseIf e.KeyChar = "." And Not txt_precioventa.Text.IndexOf(".") Then
                 e.Handled = True
-            ElseIf e.KeyChar = "." And Not txt_precioventa.Text.IndexOf(".") Then
+            ElseIf e.KeyChar = "," And Not txt_precioventa.Text.IndexOf(",") Then
                 e.Handled = True
             ElseIf e.KeyChar = "." Or e.KeyChar = "," Then
                 e.Handled = False

@@ -39,7 +39,7 @@ Partial Public Class frmPrincipal
                 e.Handled = False
             ElseIf (e.KeyChar = "-") And Not txt_coste.Text.IndexOf("-") Then
                 e.Handled = True
-            ElseIf (e.KeyChar = ".") And Not txt_coste.Text.IndexOf("-") Then
+            ElseIf (e.KeyChar = ",") And Not txt_coste.Text.IndexOf(",") Then
                 e.Handled = True
             ElseIf (e.KeyChar = "-") Or (e.KeyChar = ",") Then
                 e.Handled = False
@@ -411,10 +411,11 @@ Partial Public Class frmPrincipal
 
 
                     ' This is a values fragment in the order product code, ingredient code,
-                    ' quantity. For example, " (12, 7, 2, ".
+                    ' quantity. For example, " (12, 7, 2, ". Str writes the quantity with a
+                    ' point whatever the culture, so its decimals don't split the list.
                     PreviousText = " (" + lb_codigoproducto.Text + ", "
                     PreviousText = PreviousText + LanguageCode + ", "
-                    PreviousText = PreviousText + CStr(pvp_producto_elaborado) + ", "
+                    PreviousText = PreviousText + Str(pvp_producto_elaborado) + ", "
                     ColumnIndex = ColumnIndex + 1
 
                     DatabaseConnection.Insert_BD_Local("Ingredientes_Producto_Elaborado", PreviousText, "", False, "")

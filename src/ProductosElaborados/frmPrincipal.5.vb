@@ -69,7 +69,7 @@ Partial Public Class frmPrincipal
 
                     'Calculo el benefecio.
 
-                    ItemCount = Val(txt_precioventa.Text) - Val(txt_coste.Text)
+                    ItemCount = Val(txt_precioventa.Text.Replace(",", ".")) - Val(txt_coste.Text.Replace(",", "."))
 
                     codproducto = 1
 
@@ -199,8 +199,8 @@ Partial Public Class frmPrincipal
                 codzona = List_zonas.SelectedValue
 
                 ' Profit is sale price minus cost read with Val. For example, "12.50" and "8" give
-                ' 4.5. Val stops at the first character it cannot read, so "12,50" counts as 12.
-                ItemCount = Val(txt_precioventa.Text) - Val(txt_coste.Text)
+                ' 4.5. Val reads only a point as the decimal mark, so a typed comma is turned into one.
+                ItemCount = Val(txt_precioventa.Text.Replace(",", ".")) - Val(txt_coste.Text.Replace(",", "."))
 
                 codproducto = 1
 

@@ -47,7 +47,7 @@ Partial Public Class frmPrincipal
     Private CategoryId As Integer
     Private ImageFileName As String
     Private Description As String
-    Private ItemCount As Integer
+    Private ItemCount As Double
     Private LanguageCode As String
     Private RowIndex As Integer
     Private CurrentPath As String
