@@ -62,7 +62,7 @@ Namespace UtilidadesNet
             Return Ejecutar("INSERT INTO " & tabla & columnas & " VALUES (" & String.Join(", ", marcas) & ")", datos)
         End Function
 
-        ''' <summary>Updates the rows that the where clause selects with the "campo='valor'," pairs.</summary>
+        ''' <summary>Updates the rows that the where clause selects with the "campo='valor'," pairs, and gives their number.</summary>
         Public Function Update_BD_Local(ByVal tabla As String, ByVal campos As String, ByVal valores As String, ByVal opcion As Boolean, ByVal where As String, ByVal opcion2 As Boolean, ByVal extra As String, ByVal extra2 As String, ByVal extra3 As String, ByVal limite As Integer) As Integer
             Dim nombres As New List(Of String)
             Dim datos As List(Of Object) = LeerCampos(campos, nombres)

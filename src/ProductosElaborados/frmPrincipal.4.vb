@@ -227,9 +227,9 @@ Partial Public Class frmPrincipal
 
         End If
 
-        ' In modify mode the quantity panel stays visible after cancel, unlike new mode.
+        ' In modify mode too, cancel closes the quantity panel.
         If UnitName = "ModificarElaborado" Then
-            panel_cantidad_ingrediente.Visible = True
+            panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True
             bt_aceptar.Visible = True
 

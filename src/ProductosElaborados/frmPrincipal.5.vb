@@ -237,7 +237,10 @@ Partial Public Class frmPrincipal
                     consulta = "cod_familia='" & Cod_Familia & "',"
                     consulta = consulta & "Cod_producto='" & CategoryId & "',"
 
-                    DatabaseConnection.Update_BD_Local("pro_relfamilia", consulta, "", False, campocod_producto & "='" & CategoryId & "'", False, "", "", "", -1)
+                    ' A product with no family link yet gets one.
+                    If DatabaseConnection.Update_BD_Local("pro_relfamilia", consulta, "", False, campocod_producto & "='" & CategoryId & "'", False, "", "", "", -1) = 0 Then
+                        DatabaseConnection.Insert_BD_Local("pro_relfamilia", consulta, "", False, "")
+                    End If
 
                 End If
 

@@ -493,11 +493,12 @@ Partial Public Class frmPrincipal
                 If fichero.Length > 0 Then
                     Dim cadenaConexion As String = Traduccion(797) & fichero
                     PrimaryConnection = New OleDbConnection(cadenaConexion)
-                    ' If Open fails, PrimaryConnection still holds the new unopened connection and no
-                    ' message is shown. Only errors outside this block reach the message below.
+                    ' If Open fails, PrimaryConnection still holds the new unopened connection, and
+                    ' the same message as below tells why.
                     Try
                         PrimaryConnection.Open()
                     Catch exApertura As Exception
+                        MessageBox.Show(Traduccion(1100) & exApertura.Message)
                     End Try
                 End If
             Catch ex As Exception
