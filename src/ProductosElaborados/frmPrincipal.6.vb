@@ -492,6 +492,7 @@ Partial Public Class frmPrincipal
                 Dim fichero As String = dialogo.FileName
                 If fichero.Length > 0 Then
                     Dim cadenaConexion As String = Traduccion(797) & fichero
+                    If PrimaryConnection IsNot Nothing Then PrimaryConnection.Close()
                     PrimaryConnection = New OleDbConnection(cadenaConexion)
                     ' If Open fails, PrimaryConnection still holds the new unopened connection, and
                     ' the same message as below tells why.
