@@ -363,7 +363,7 @@ Partial Public Class frmPrincipal
 
     Private Sub SearchProduct(sender As Object, e As EventArgs) Handles cmdBuscar.Click
         Dim miFormBuscar As frmBuscar
-        miFormBuscar = New frmBuscar(PrimaryConnection, LastSearchText, LastSelectedCode, ErrorMessage)
+        miFormBuscar = New frmBuscar(PrimaryConnection, Disk, Processor, LanguageName)
         ' Product data and ingredients are loaded only when the search dialog closes with OK.
         If miFormBuscar.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Panel_productoselaborados.Top = stoderecha.Top
@@ -469,7 +469,7 @@ Partial Public Class frmPrincipal
 
     Private Sub ApplyTranslation()
         ' Translation is skipped when the language equals Traduccion(776).
-        If ErrorMessage <> Traduccion(776) Then
+        If LanguageName <> Traduccion(776) Then
             LanguageHelper = New UtilidadesNet.IdiomasNet
             LanguageHelper.TraducirFormulario(PrimaryConnection, Me)
         End If

@@ -20,16 +20,16 @@ Partial Public Class frmPrincipal
 
         PrimaryConnection = conexion
         DatabaseConnection = New ConexionNet(PrimaryConnection)
-        LastSearchText = disco
-        LastSelectedCode = proc
+        Disk = disco
+        Processor = proc
         ' The colour settings key is the assembly name, a dot and the form's full type name.
-        ColorHelper = New ColorearNet(PrimaryConnection, LastSearchText, LastSelectedCode, Reflection.Assembly.GetExecutingAssembly.GetName.Name & "." & Me.GetType.ToString())
-        ResizeHelper = New RedimensionarNet(PrimaryConnection, LastSearchText, LastSelectedCode)
-        ErrorMessage = idiomaTrad
-        WarningMessage = LastSearchText & LastSelectedCode
+        ColorHelper = New ColorearNet(PrimaryConnection, Disk, Processor, Reflection.Assembly.GetExecutingAssembly.GetName.Name & "." & Me.GetType.ToString())
+        ResizeHelper = New RedimensionarNet(PrimaryConnection, Disk, Processor)
+        LanguageName = idiomaTrad
+        TerminalId = Disk & Processor
 
         AbroConexionInformes()
-        ConfirmationMessage = obtenerNombreBD()
+        DatabaseName = obtenerNombreBD()
         lanzarPrincipal()
     End Sub
 
@@ -40,17 +40,17 @@ Partial Public Class frmPrincipal
 
         'Obtenemos el disco y procedimiento
 
-        Call ObtenerDisco_Procesador(LastSearchText, LastSelectedCode)
+        Call ObtenerDisco_Procesador(Disk, Processor)
 
         DatabaseConnection = ConexionNet.AbrirConexion()
         PrimaryConnection = DatabaseConnection._conexion
-        ResizeHelper = New RedimensionarNet(PrimaryConnection, LastSearchText, LastSelectedCode)
-        ColorHelper = New ColorearNet(PrimaryConnection, LastSearchText, LastSelectedCode, Reflection.Assembly.GetExecutingAssembly.GetName.Name & "." & Me.GetType.ToString())
+        ResizeHelper = New RedimensionarNet(PrimaryConnection, Disk, Processor)
+        ColorHelper = New ColorearNet(PrimaryConnection, Disk, Processor, Reflection.Assembly.GetExecutingAssembly.GetName.Name & "." & Me.GetType.ToString())
 
-        WarningMessage = LastSearchText & LastSelectedCode
+        TerminalId = Disk & Processor
 
         AbroConexionInformes()
-        ConfirmationMessage = obtenerNombreBD()
+        DatabaseName = obtenerNombreBD()
         lanzarPrincipal()
 
     End Sub

@@ -75,17 +75,17 @@ Partial Public Class frmPrincipal
     Private ResizeHelper As UtilidadesNet.RedimensionarNet
     Private ColorHelper As UtilidadesNet.ColorearNet
 
-    Private LastSearchText As String
-    Private LastSelectedCode As String
+    Private Disk As String
+    Private Processor As String
     ''' <summary>
     ''' Double stores binary fractions, so a price such as 1.10 is held approximately. Round before
     ''' comparing two amounts or turning one into text.
     ''' </summary>
     Private BasePrice As Double
     Private SalePrice As Double
-    Private ErrorMessage As String
-    Private WarningMessage As String
-    Private ConfirmationMessage As String
+    Private LanguageName As String
+    Private TerminalId As String
+    Private DatabaseName As String
 
     Private LanguageHelper As UtilidadesNet.IdiomasNet
 
