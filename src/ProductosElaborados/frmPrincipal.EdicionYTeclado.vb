@@ -79,7 +79,7 @@ Partial Public Class frmPrincipal
     Private Sub OnQuantityKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_cantidad_ingrediente.KeyPress
         ' Control de evento pulsación de tecla
         '
-        e.KeyChar = ValidationHelper.textoNumerico(e.KeyChar, sender, PageIndex)
+        e.KeyChar = ValidationHelper.textoNumerico(e.KeyChar, sender, DecimalPlaces)
 
         ' The check uses the character returned by textoNumerico, so Enter confirms the quantity
         ' only if that filter passes it through.
@@ -317,10 +317,10 @@ Partial Public Class frmPrincipal
 
 
                     ' Cost, sale price, tax and quantity go through textoNumerico, which also gets
-                    ' the box and PageIndex. Description and search go through textoSoloNumeros.
+                    ' the box and DecimalPlaces. Description and search go through textoSoloNumeros.
                     ' Other boxes take the character unchanged.
                     Case txt_coste.Name, txt_precioventa.Name, txt_impuesto.Name, txt_cantidad_ingrediente.Name
-                        KeyAscini = ValidationHelper.textoNumerico(CChar(nomBoton.Tag), Caja_Usar, PageIndex)
+                        KeyAscini = ValidationHelper.textoNumerico(CChar(nomBoton.Tag), Caja_Usar, DecimalPlaces)
                     Case txt_descripcion.Name, txt_buscanombre.Name
                         KeyAscini = ValidationHelper.textoSoloNumeros(CChar(nomBoton.Tag))
                 End Select
@@ -368,7 +368,7 @@ Partial Public Class frmPrincipal
         If miFormBuscar.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Panel_productoselaborados.Top = stoderecha.Top
             Panel_productoselaborados.Left = stoderecha.Left
-            SelectedRow = miFormBuscar.Valor
+            CurrentProductCode = miFormBuscar.Valor
 
 
             cargardatosdelproducto()

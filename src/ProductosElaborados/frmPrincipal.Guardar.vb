@@ -56,7 +56,7 @@ Partial Public Class frmPrincipal
                         On Error GoTo 0
                     End If
 
-                    SupplierCode = Bt_color.Tag
+                    ColorCode = Bt_color.Tag
 
                     ' VerEnCaja is stored as -1 when checked and 0 when not.
                     If Check_mostrarcaja.Checked = True Then
@@ -96,7 +96,7 @@ Partial Public Class frmPrincipal
                     consulta = consulta & "Posic_pantalla='" & IIf(txt_posicionpantalla.Text = "", 0, txt_posicionpantalla.Text.Replace("'", "''")) & "',"
                     consulta = consulta & "Estado=Null,"
                     consulta = consulta & "VerEnCaja='" & LeftMargin & "',"
-                    consulta = consulta & "Color_boton='" & SupplierCode & "',"
+                    consulta = consulta & "Color_boton='" & ColorCode & "',"
                     ' An empty description falls back to the product code.
                     consulta = consulta & "Descripcion='" & IIf(txt_descripcion.Text = "", CodigoProd, txt_descripcion.Text.Replace("'", "''")) & "',"
                     consulta = consulta & "Cod_promocion='" & TopMargin & "',"
@@ -188,7 +188,7 @@ Partial Public Class frmPrincipal
                     On Error GoTo 0
                 End If
 
-                SupplierCode = Bt_color.Tag
+                ColorCode = Bt_color.Tag
 
                 If Check_mostrarcaja.Checked = True Then
                     LeftMargin = -1
@@ -221,7 +221,7 @@ Partial Public Class frmPrincipal
                 consulta = consulta & "tipo_producto='" & codproducto & "',"
                 consulta = consulta & "Posic_pantalla='" & txt_posicionpantalla.Text.Replace("'", "''") & "',"
                 consulta = consulta & "VerEnCaja='" & LeftMargin & "',"
-                consulta = consulta & "Color_boton='" & SupplierCode & "',"
+                consulta = consulta & "Color_boton='" & ColorCode & "',"
                 consulta = consulta & "Descripcion='" & txt_descripcion.Text.Replace("'", "''") & "',"
                 consulta = consulta & "Cod_promocion='" & TopMargin & "',"
                 consulta = consulta & "Cod_zona='" & codzona & "',"

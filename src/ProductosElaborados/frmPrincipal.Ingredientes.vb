@@ -326,13 +326,13 @@ Partial Public Class frmPrincipal
         Dim cDialog As New ColorDialog()
         If cDialog.ShowDialog() = DialogResult.OK Then
             ' ToArgb gives a signed integer, for example -65536 for opaque red. The colour is kept
-            ' as that text in the button Tag and in SupplierCode.
+            ' as that text in the button Tag and in ColorCode.
             Dim width As String = cDialog.Color.ToArgb()
             If width.Length > 0 Then
                 sender.Tag = width
                 sender.BackColor = cDialog.Color
             End If
-            SupplierCode = Bt_color.Tag
+            ColorCode = Bt_color.Tag
         End If
     End Sub
     Private Sub OnAcceptQuantityClick(sender As Object, e As EventArgs) Handles bt_aceptarcantidad.Click

@@ -60,9 +60,8 @@ Partial Public Class frmPrincipal
         ' The wrapper is rebuilt around PrimaryConnection. In both constructors PrimaryConnection
         ' is set before the form loads.
         DatabaseConnection = New ConexionNet(PrimaryConnection)
-        ' This needs the connection wrapper created on the line above. The number of decimals is
-        ' kept in PageIndex.
-        PageIndex = Obtenerdecimales()
+        ' This needs the connection wrapper created on the line above.
+        DecimalPlaces = Obtenerdecimales()
         PantallaInicial()
         LineaHorizontal1.ColorLinea = color_linea
 
@@ -100,10 +99,10 @@ Partial Public Class frmPrincipal
 
         cargarProductosElaborados()
 
-        ' This must run after cargarProductosElaborados. That call sets LastUpdateTicks to the
+        ' This must run after cargarProductosElaborados. That call sets FirstProductCode to the
         ' first listed product's code, so the ingredients loaded below belong to that product. On
         ' an empty product table, the previous value, or 0 at start, is kept.
-        SelectedRow = CInt(LastUpdateTicks)
+        CurrentProductCode = CInt(FirstProductCode)
 
         cargarzonas()
         cargardatosdelproducto()
@@ -223,8 +222,8 @@ Partial Public Class frmPrincipal
                 ' The list always holds at least the "Todas" entry, so this branch is always
                 ' taken.
                 lblCodFamilia.Tag = DirectCast(l_objetoPanel(0), PanelTactil2017.ObjetoPanel).Valor
-                CurrentUserName = DirectCast(l_objetoPanel(0), PanelTactil2017.ObjetoPanel).TextoLabel
-                ActiveColor = DirectCast(l_objetoPanel(0), PanelTactil2017.ObjetoPanel).BackColor
+                FamilyName = DirectCast(l_objetoPanel(0), PanelTactil2017.ObjetoPanel).TextoLabel
+                FamilyColor = DirectCast(l_objetoPanel(0), PanelTactil2017.ObjetoPanel).BackColor
             End If
         End If
 
@@ -237,9 +236,9 @@ Partial Public Class frmPrincipal
 
         lblCodFamilia.Tag = contenedor.Valor
 
-        CurrentUserName = contenedor.TextoLabel
-        ActiveColor = contenedor.BackColor
-        lb_nombrefamilias.Text = CurrentUserName
+        FamilyName = contenedor.TextoLabel
+        FamilyColor = contenedor.BackColor
+        lb_nombrefamilias.Text = FamilyName
 
 
     End Sub
@@ -343,7 +342,7 @@ Partial Public Class frmPrincipal
 
         ' This copies the value left by the previous load, before the table is read again.
         ' PantallaInicial overwrites it afterwards.
-        SelectedRow = CInt(LastUpdateTicks)
+        CurrentProductCode = CInt(FirstProductCode)
 
         Dim sql As String
 
@@ -376,7 +375,7 @@ Partial Public Class frmPrincipal
         If (grid_productoselaborados.Rows.Count > 0) Then
             ' Column 0 holds the product code. It is remembered so the first row becomes the
             ' current product on the initial screen.
-            LastUpdateTicks = CLng(grid_productoselaborados.Rows(0).Cells(0).Value.ToString)
+            FirstProductCode = CLng(grid_productoselaborados.Rows(0).Cells(0).Value.ToString)
 
         End If
 
@@ -400,7 +399,7 @@ Partial Public Class frmPrincipal
         consulta1 = "SELECT ingredientes.nombre, detalles_productos.cod_ingrediente, detalles_productos.cantidad " _
                     & "FROM detalles_productos " _
                     & "INNER JOIN ingredientes ON ingredientes.cod_ingrediente = detalles_productos.cod_ingrediente " _
-                    & " WHERE detalles_productos.cod_elaborado = " & CStr(SelectedRow) & " ORDER BY ingredientes.nombre;"
+                    & " WHERE detalles_productos.cod_elaborado = " & CStr(CurrentProductCode) & " ORDER BY ingredientes.nombre;"
 
 
         Dim rs As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader(consulta1)

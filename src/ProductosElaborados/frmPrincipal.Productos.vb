@@ -7,23 +7,23 @@ Partial Public Class frmPrincipal
     Inherits Form
 
     Sub cargardatosdelproducto()
-        Dim sql As String = "Select * FROM " & TablaBd & " WHERE " & campoid & "=" & SelectedRow
+        Dim sql As String = "Select * FROM " & TablaBd & " WHERE " & campoid & "=" & CurrentProductCode
         Dim posiciondelproducto As Integer
 
 
         Dim Coneccion As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader(sql)
         While Coneccion.Read
 
-            IsIncluded = CType(Coneccion(campobd_seleccionparatpv), Boolean)
-            If IsIncluded = False Then
+            ShowInTill = CType(Coneccion(campobd_seleccionparatpv), Boolean)
+            If ShowInTill = False Then
                 Check_mostrarcaja.Checked = False
             Else
                 Check_mostrarcaja.Checked = True
             End If
 
 
-            Quantity = IIf(IsDBNull(Coneccion("Tipo")), TiposDeZonas.zona, Coneccion("Tipo"))
-            If Quantity = TiposDeZonas.zona Then
+            ZoneType = IIf(IsDBNull(Coneccion("Tipo")), TiposDeZonas.zona, Coneccion("Tipo"))
+            If ZoneType = TiposDeZonas.zona Then
             Else
             End If
 
@@ -37,18 +37,18 @@ Partial Public Class frmPrincipal
             txt_posicionpantalla.Text = IIf(IsDBNull(Coneccion("Posicion")), caracter_vacio, Coneccion("Posicion"))
 
             posiciondelproducto = IIf(IsDBNull(Coneccion("IDPosicion")), 0, Coneccion("IDPosicion"))
-            Quantity = Coneccion(campobd_Tipozona)
-            If Quantity = 0 Then
+            ZoneType = Coneccion(campobd_Tipozona)
+            If ZoneType = 0 Then
             End If
-            If Quantity = 1 Then
+            If ZoneType = 1 Then
             End If
 
             If Coneccion("Color").ToString.Length > 0 Then
                 Bt_color.BackColor = Color.FromArgb(255, Color.FromArgb(CInt(Coneccion("Color"))))
-                SupplierCode = Bt_color.BackColor.ToArgb.ToString
+                ColorCode = Bt_color.BackColor.ToArgb.ToString
             Else
                 Bt_color.BackColor = color_boton
-                SupplierCode = Bt_color.BackColor.ToArgb.ToString
+                ColorCode = Bt_color.BackColor.ToArgb.ToString
             End If
 
             'Imagen del producto
@@ -61,13 +61,13 @@ Partial Public Class frmPrincipal
                         On Error GoTo 0
                     End If
                 End If
-                SupplierName = CStr(Coneccion("imagen"))
+                ImageName = CStr(Coneccion("imagen"))
             Else
                 On Error Resume Next
                 On Error GoTo 0
             End If
             ' The section is the family that pro_relfamilia links to the product.
-            Dim sql3 As String = "SELECT *FROM  Secciones WHERE IDSeccion = (SELECT cod_familia FROM pro_relfamilia WHERE " & campocod_producto & " = " & SelectedRow & ")"
+            Dim sql3 As String = "SELECT *FROM  Secciones WHERE IDSeccion = (SELECT cod_familia FROM pro_relfamilia WHERE " & campocod_producto & " = " & CurrentProductCode & ")"
             Dim h_secciones As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader(sql3)
             If h_secciones.Read Then
                 lb_nombrefamilias.Text = IIf(IsDBNull(h_secciones("Seccion")), "SIN FAMILIA DEFINIDA", h_secciones("Seccion"))
@@ -157,12 +157,11 @@ Partial Public Class frmPrincipal
             If row < 0 Or row >= grid_productoselaborados.Rows.Count Then
                 row = 0
             End If
-            ScreenPosition = grid_productoselaborados.Rows(row).Cells(0).Value.ToString
+            CurrentProductCode = grid_productoselaborados.Rows(row).Cells(0).Value.ToString
 
             Panel_productoselaborados.Top = stoderecha.Top
             Panel_productoselaborados.Left = stoderecha.Left
 
-            SelectedRow = ScreenPosition
             cargardatosdelproducto()
 
             Panel_ingredientesincluidos.Visible = True

@@ -20,7 +20,7 @@ Partial Public Class frmPrincipal
 
     Public Caja_Usar As TextBox
 
-    Private LastUpdateTicks As Long
+    Private FirstProductCode As Long
     Private ProductCount As Integer
     Private ProductFilter As String
     Private ProductCode As String
@@ -38,12 +38,11 @@ Partial Public Class frmPrincipal
     Private Shadows ProductName As String
     Private IngredientFilter As String
     Private SearchText As String
-    Private IsIncluded As Boolean
-    Private Quantity As Integer
-    Private SupplierName As String
-    Private SupplierCode As String
-    Private ScreenPosition As Integer
-    Private SelectedRow As Integer
+    Private ShowInTill As Boolean
+    Private ZoneType As Integer
+    Private ImageName As String
+    Private ColorCode As String
+    Private CurrentProductCode As Integer
     Private CategoryId As Integer
     Private ImageFileName As String
     Private Description As String
@@ -64,11 +63,11 @@ Partial Public Class frmPrincipal
     Friend WithEvents objPanel_Familias As PanelTactil2017.ObjetoPanel
     Friend WithEvents objPanel_productos As PanelTactil2017.ObjetoPanel
 
-    Private ActiveColor As Color
-    Private CurrentUserName As String
+    Private FamilyColor As Color
+    Private FamilyName As String
     Private InputBox As TextBox
     Private ValidationHelper As UtilidadesNet.ComprobacionesNet
-    Private PageIndex As Integer
+    Private DecimalPlaces As Integer
     Private PrimaryConnection As OleDbConnection
     Private SecondaryConnection As OleDbConnection
 
