@@ -2,7 +2,7 @@ Namespace ProductosElaborados
 
     ''' <summary>
     ''' Names of the tables, views and columns that the form's SQL uses (Database/esquema.sql makes
-    ''' them), and the texts that mark the form's new and edit modes in UnitName.
+    ''' them), and the texts that mark the form's new and edit modes in SaveMode.
     ''' </summary>
     Public Module Constantes
 

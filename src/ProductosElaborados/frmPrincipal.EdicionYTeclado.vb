@@ -106,7 +106,7 @@ Partial Public Class frmPrincipal
         bt_cancelar.Visible = True
 
 
-        UnitName = Traduccion(516)
+        SaveMode = Traduccion(516)
 
         habilitardatos()
 

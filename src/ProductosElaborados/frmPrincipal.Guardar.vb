@@ -6,7 +6,7 @@ Partial Public Class frmPrincipal
     Inherits Form
 
     ''' <summary>
-    ''' Saves the product shown on the form. UnitName InsertNewRegister inserts a new product and
+    ''' Saves the product shown on the form. SaveMode InsertNewRegister inserts a new product and
     ''' UpdateRegister updates the one whose code is in lb_codigoproducto. With an empty ingredient grid neither mode writes
     ''' anything.
     ''' </summary>
@@ -21,7 +21,7 @@ Partial Public Class frmPrincipal
             MsgBox("Debe Incluir al menos un ingrediente al producto para poder continuar.")
         Else
 
-            If UnitName = InsertNewRegister Then
+            If SaveMode = InsertNewRegister Then
 
                 ' The save goes ahead only when ValidateInput returns False.
                 If ValidateInput() = False Then
@@ -60,16 +60,16 @@ Partial Public Class frmPrincipal
 
                     ' VerEnCaja is stored as -1 when checked and 0 when not.
                     If Check_mostrarcaja.Checked = True Then
-                        LeftMargin = -1
+                        ShowInTillValue = -1
                     Else
-                        LeftMargin = 0
+                        ShowInTillValue = 0
                     End If
 
                     codzona = List_zonas.SelectedValue
 
                     'Calculo el benefecio.
 
-                    ItemCount = Val(txt_precioventa.Text.Replace(",", ".")) - Val(txt_coste.Text.Replace(",", "."))
+                    Profit = Val(txt_precioventa.Text.Replace(",", ".")) - Val(txt_coste.Text.Replace(",", "."))
 
                     codproducto = 1
 
@@ -87,7 +87,7 @@ Partial Public Class frmPrincipal
                     ' Empty cost, price, tax and position are stored as 0 here. Edit mode stores
                     ' them as empty text.
                     consulta = consulta & "Coste='" & IIf(txt_coste.Text = "", 0, txt_coste.Text.Replace("'", "''")) & "',"
-                    consulta = consulta & "Beneficio='" & ItemCount & "',"
+                    consulta = consulta & "Beneficio='" & Profit & "',"
                     consulta = consulta & "PrecioVenta='" & IIf(txt_precioventa.Text = "", 0, txt_precioventa.Text.Replace("'", "''")) & "',"
                     consulta = consulta & "Impuesto='" & IIf(txt_impuesto.Text = "", 0, txt_impuesto.Text.Replace("'", "''")) & "',"
                     consulta = consulta & "FichImagen='" & nombre_imagen.Replace("'", "''") & "',"
@@ -95,11 +95,11 @@ Partial Public Class frmPrincipal
                     consulta = consulta & "Tipo_Producto='" & codproducto & "',"
                     consulta = consulta & "Posic_pantalla='" & IIf(txt_posicionpantalla.Text = "", 0, txt_posicionpantalla.Text.Replace("'", "''")) & "',"
                     consulta = consulta & "Estado=Null,"
-                    consulta = consulta & "VerEnCaja='" & LeftMargin & "',"
+                    consulta = consulta & "VerEnCaja='" & ShowInTillValue & "',"
                     consulta = consulta & "Color_boton='" & ColorCode & "',"
                     ' An empty description falls back to the product code.
                     consulta = consulta & "Descripcion='" & IIf(txt_descripcion.Text = "", CodigoProd, txt_descripcion.Text.Replace("'", "''")) & "',"
-                    consulta = consulta & "Cod_promocion='" & TopMargin & "',"
+                    consulta = consulta & "Cod_promocion='" & PromotionCode & "',"
                     consulta = consulta & "Cod_zona='" & codzona & "',"
                     ' New products always get Cod_familia 1 in the product row. The family chosen
                     ' in lblCodFamilia is linked separately in pro_relfamilia.
@@ -107,28 +107,28 @@ Partial Public Class frmPrincipal
 
                     DatabaseConnection.Insert_BD_Local(tabla_productos, consulta, "", False, "")
 
-                    CategoryId = CodigoProd
+                    ItemCode = CodigoProd
 
-                    RowIndex = grid_ingredientes_incluidos.RowCount
+                    IngredientRowCount = grid_ingredientes_incluidos.RowCount
 
-                    ' ColumnIndex steps through grid rows. Column 0 holds the ingredient code and
+                    ' IngredientRow steps through grid rows. Column 0 holds the ingredient code and
                     ' column 2 the quantity.
-                    For ColumnIndex = 0 To RowIndex - 1
+                    For IngredientRow = 0 To IngredientRowCount - 1
 
                         Dim cantidad_double As Double
 
-                        LanguageCode = grid_ingredientes_incluidos.Item(0, ColumnIndex).Value
-                        CurrentPath = grid_ingredientes_incluidos.Item(2, ColumnIndex).Value
+                        IngredientCode = grid_ingredientes_incluidos.Item(0, IngredientRow).Value
+                        QuantityText = grid_ingredientes_incluidos.Item(2, IngredientRow).Value
 
-                        cantidad_double = CDbl(CurrentPath)
+                        cantidad_double = CDbl(QuantityText)
 
-                        PreviousText = "cod_producto='" & CategoryId & "',"
-                        PreviousText = PreviousText & "Cod_ingrediente='" & LanguageCode & "',"
-                        PreviousText = PreviousText & "Cantidad='" & cantidad_double & "',"
+                        FieldsText = "cod_producto='" & ItemCode & "',"
+                        FieldsText = FieldsText & "Cod_ingrediente='" & IngredientCode & "',"
+                        FieldsText = FieldsText & "Cantidad='" & cantidad_double & "',"
 
-                        DatabaseConnection.Insert_BD_Local(tabla_compone, PreviousText, "", False, "")
+                        DatabaseConnection.Insert_BD_Local(tabla_compone, FieldsText, "", False, "")
 
-                        PreviousText = ""
+                        FieldsText = ""
                     Next
 
                     consulta = ""
@@ -158,11 +158,11 @@ Partial Public Class frmPrincipal
 
             End If
 
-            If UnitName = UpdateRegister Then
+            If SaveMode = UpdateRegister Then
 
                 ' Edit mode rewrites only the product fields and the family link. The ingredient
                 ' rows stored for this product are left as they are.
-                CategoryId = CInt(lb_codigoproducto.Text)
+                ItemCode = CInt(lb_codigoproducto.Text)
                 If pic_imagen.Tag <> "" Then
                     If pic_imagen.Tag <> "" Then
 
@@ -191,16 +191,16 @@ Partial Public Class frmPrincipal
                 ColorCode = Bt_color.Tag
 
                 If Check_mostrarcaja.Checked = True Then
-                    LeftMargin = -1
+                    ShowInTillValue = -1
                 Else
-                    LeftMargin = 0
+                    ShowInTillValue = 0
                 End If
 
                 codzona = List_zonas.SelectedValue
 
                 ' Profit is sale price minus cost read with Val. For example, "12.50" and "8" give
                 ' 4.5. Val reads only a point as the decimal mark, so a typed comma is turned into one.
-                ItemCount = Val(txt_precioventa.Text.Replace(",", ".")) - Val(txt_coste.Text.Replace(",", "."))
+                Profit = Val(txt_precioventa.Text.Replace(",", ".")) - Val(txt_coste.Text.Replace(",", "."))
 
                 codproducto = 1
 
@@ -213,21 +213,21 @@ Partial Public Class frmPrincipal
 
                 consulta = "Nombre_boton='" & txt_nombre.Text.Replace("'", "''") & "',"
                 consulta = consulta & "Coste='" & txt_coste.Text.Replace("'", "''") & "',"
-                consulta = consulta & "Beneficio='" & ItemCount & "',"
+                consulta = consulta & "Beneficio='" & Profit & "',"
                 consulta = consulta & "PrecioVenta='" & txt_precioventa.Text.Replace("'", "''") & "',"
                 consulta = consulta & "Impuesto='" & txt_impuesto.Text.Replace("'", "''") & "',"
                 consulta = consulta & "FichImagen='" & nombre_imagen.Replace("'", "''") & "',"
                 consulta = consulta & CampoSiEsDeEdi & "='" & False & "',"
                 consulta = consulta & "tipo_producto='" & codproducto & "',"
                 consulta = consulta & "Posic_pantalla='" & txt_posicionpantalla.Text.Replace("'", "''") & "',"
-                consulta = consulta & "VerEnCaja='" & LeftMargin & "',"
+                consulta = consulta & "VerEnCaja='" & ShowInTillValue & "',"
                 consulta = consulta & "Color_boton='" & ColorCode & "',"
                 consulta = consulta & "Descripcion='" & txt_descripcion.Text.Replace("'", "''") & "',"
-                consulta = consulta & "Cod_promocion='" & TopMargin & "',"
+                consulta = consulta & "Cod_promocion='" & PromotionCode & "',"
                 consulta = consulta & "Cod_zona='" & codzona & "',"
 
                 ' The row is matched on its code, and the code column itself is not changed.
-                DatabaseConnection.Update_BD_Local(tabla_productos, consulta, "", False, campocodigo & "='" & CategoryId & "'", False, "", "", "", -1)
+                DatabaseConnection.Update_BD_Local(tabla_productos, consulta, "", False, campocodigo & "='" & ItemCode & "'", False, "", "", "", -1)
 
                 consulta = ""
 
@@ -235,10 +235,10 @@ Partial Public Class frmPrincipal
 
                 If Cod_Familia > 0 Then
                     consulta = "cod_familia='" & Cod_Familia & "',"
-                    consulta = consulta & "Cod_producto='" & CategoryId & "',"
+                    consulta = consulta & "Cod_producto='" & ItemCode & "',"
 
                     ' A product with no family link yet gets one.
-                    If DatabaseConnection.Update_BD_Local("pro_relfamilia", consulta, "", False, campocod_producto & "='" & CategoryId & "'", False, "", "", "", -1) = 0 Then
+                    If DatabaseConnection.Update_BD_Local("pro_relfamilia", consulta, "", False, campocod_producto & "='" & ItemCode & "'", False, "", "", "", -1) = 0 Then
                         DatabaseConnection.Insert_BD_Local("pro_relfamilia", consulta, "", False, "")
                     End If
 

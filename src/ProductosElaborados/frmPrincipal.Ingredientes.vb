@@ -18,7 +18,7 @@ Partial Public Class frmPrincipal
             txt_precioventa.BackColor = color_foco
         End If
 
-        If UnitName = "Integer" Then
+        If SaveMode = "Integer" Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = True
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -27,7 +27,7 @@ Partial Public Class frmPrincipal
                 e.Handled = True
             End If
         End If
-        If UnitName = "NuevoElaborado" Or UnitName = "ModificarElaborado" Then
+        If SaveMode = "NuevoElaborado" Or SaveMode = "ModificarElaborado" Then
             ' A typed '.' is turned into ',' before the checks below run, so the box only receives
             ' ',' as the decimal mark.
             If e.KeyChar = "." Then
@@ -60,7 +60,7 @@ Partial Public Class frmPrincipal
             txt_posicionpantalla.BackColor = color_foco
         End If
 
-        If UnitName = "Integer" Then
+        If SaveMode = "Integer" Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = True
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -70,7 +70,7 @@ Partial Public Class frmPrincipal
             End If
         End If
         ' Only digits and control keys such as Backspace reach the box.
-        If UnitName = "NuevoElaborado" Or UnitName = "ModificarElaborado" Then
+        If SaveMode = "NuevoElaborado" Or SaveMode = "ModificarElaborado" Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = False
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -97,7 +97,7 @@ Partial Public Class frmPrincipal
         grid_productosventa.Visible = True
         cargarproductos("")
 
-        If UnitName = "Integer" Then
+        If SaveMode = "Integer" Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = True
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -106,7 +106,7 @@ Partial Public Class frmPrincipal
                 e.Handled = True
             End If
         End If
-        If UnitName = "NuevoElaborado" Or UnitName = "ModificarElaborado" Then
+        If SaveMode = "NuevoElaborado" Or SaveMode = "ModificarElaborado" Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = False
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -196,10 +196,10 @@ Partial Public Class frmPrincipal
             Dim nombreproducto As String = grid_productosventa.Rows(fila).Cells(2).Value.ToString
             ' The name and code are kept for aceptarcantidadproducto, which adds them as a row of
             ' the included grid.
-            ImageFileName = nombreproducto
-            ' CategoryId is an Integer, so the code cell must hold numeric text or the conversion
+            IngredientName = nombreproducto
+            ' ItemCode is an Integer, so the code cell must hold numeric text or the conversion
             ' throws.
-            CategoryId = grid_productosventa.Rows(fila).Cells(0).Value.ToString
+            ItemCode = grid_productosventa.Rows(fila).Cells(0).Value.ToString
 
             lb_pregunta.Text = "Introduce la cantidad de " + txt_nombre.Text + " que utiliza " + nombreproducto + " a elaborar." + vbNewLine + "De lo contrario pulsa ACEPTAR para seguir"
             txt_cantidad_ingrediente.Text = ""
@@ -220,7 +220,7 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub UpdateIngredientPanels(sender As Object, e As EventArgs) Handles bt_cancelarcantidad.Click
-        If UnitName = "NuevoElaborado" Then
+        If SaveMode = "NuevoElaborado" Then
             panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True
             bt_aceptar.Visible = True
@@ -228,7 +228,7 @@ Partial Public Class frmPrincipal
         End If
 
         ' In modify mode too, cancel closes the quantity panel.
-        If UnitName = "ModificarElaborado" Then
+        If SaveMode = "ModificarElaborado" Then
             panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True
             bt_aceptar.Visible = True
@@ -257,8 +257,8 @@ Partial Public Class frmPrincipal
                 fila = 0
             End If
             Dim nombreproducto As String = grid_ingredientes.Rows(fila).Cells(2).Value.ToString
-            ImageFileName = nombreproducto
-            CategoryId = grid_ingredientes.Rows(fila).Cells(0).Value.ToString
+            IngredientName = nombreproducto
+            ItemCode = grid_ingredientes.Rows(fila).Cells(0).Value.ToString
             lb_pregunta.Text = "Introduce la cantidad de " + txt_nombre.Text + " que utiliza " + nombreproducto + " a elaborar." + vbNewLine + "De lo contrario pulsa ACEPTAR para seguir"
             txt_cantidad_ingrediente.Text = ""
             txt_cantidad_ingrediente.TextAlign = HorizontalAlignment.Center
@@ -344,11 +344,11 @@ Partial Public Class frmPrincipal
 
     Public Sub aceptarcantidadproducto()
 
-        Description = txt_cantidad_ingrediente.Text
+        IngredientQuantity = txt_cantidad_ingrediente.Text
         ' An empty quantity counts as 1.
-        If Description = "" Then Description = 1
+        If IngredientQuantity = "" Then IngredientQuantity = 1
         ' In new mode a quantity of 0 just closes the panel and adds no row.
-        If Description = 0 And UnitName = "NuevoElaborado" Then
+        If IngredientQuantity = 0 And SaveMode = "NuevoElaborado" Then
 
             panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True
@@ -383,43 +383,43 @@ Partial Public Class frmPrincipal
 
             ' Only positive quantities are added. Zero or negative values in modify mode add
             ' nothing.
-            If Description > 0 Then
+            If IngredientQuantity > 0 Then
 
                 ' The reciprocal is rounded to 4 decimals. For example, a quantity of 3 gives
                 ' 0.3333.
-                Dim k = 1 / Description
+                Dim k = 1 / IngredientQuantity
 
                 k = FormatNumber(k, 4)
 
 
                 ' The columns are code, name, quantity and reciprocal. The quantity goes in the
                 ' hidden "Un." column and the reciprocal shows under "Cantidad".
-                grid_ingredientes_incluidos.Rows.Add(CategoryId, ImageFileName, Description, k)
+                grid_ingredientes_incluidos.Rows.Add(ItemCode, IngredientName, IngredientQuantity, k)
 
 
                 ' In modify mode the row just added is read back as the last row and stored
                 ' straight away.
-                If UnitName = "ModificarElaborado" Then
-                    RowIndex = grid_ingredientes_incluidos.RowCount
-                    ColumnIndex = RowIndex - 1
+                If SaveMode = "ModificarElaborado" Then
+                    IngredientRowCount = grid_ingredientes_incluidos.RowCount
+                    IngredientRow = IngredientRowCount - 1
 
-                    LanguageCode = grid_ingredientes_incluidos(0, ColumnIndex).Value
+                    IngredientCode = grid_ingredientes_incluidos(0, IngredientRow).Value
 
-                    CurrentPath = grid_ingredientes_incluidos(2, ColumnIndex).Value
+                    QuantityText = grid_ingredientes_incluidos(2, IngredientRow).Value
                     Dim pvp_producto_elaborado As Double
-                    pvp_producto_elaborado = CDbl(CurrentPath)
+                    pvp_producto_elaborado = CDbl(QuantityText)
 
 
                     ' This is a values fragment in the order product code, ingredient code,
                     ' quantity. For example, " (12, 7, 2, ". Str writes the quantity with a
                     ' point whatever the culture, so its decimals don't split the list.
-                    PreviousText = " (" + lb_codigoproducto.Text + ", "
-                    PreviousText = PreviousText + LanguageCode + ", "
-                    PreviousText = PreviousText + Str(pvp_producto_elaborado) + ", "
-                    ColumnIndex = ColumnIndex + 1
+                    FieldsText = " (" + lb_codigoproducto.Text + ", "
+                    FieldsText = FieldsText + IngredientCode + ", "
+                    FieldsText = FieldsText + Str(pvp_producto_elaborado) + ", "
+                    IngredientRow = IngredientRow + 1
 
-                    DatabaseConnection.Insert_BD_Local("Ingredientes_Producto_Elaborado", PreviousText, "", False, "")
-                    PreviousText = ""
+                    DatabaseConnection.Insert_BD_Local("Ingredientes_Producto_Elaborado", FieldsText, "", False, "")
+                    FieldsText = ""
                 End If
             End If
         End If

@@ -7,11 +7,11 @@ Namespace ProductosElaborados
 Partial Public Class frmPrincipal
     Inherits System.Windows.Forms.Form
 
-    Dim UnitName As String = ""
-    Dim LeftMargin As Integer = 1
-    Dim TopMargin As Integer = 1
-    Dim PreviousText As String = ""
-    Dim ColumnIndex As Integer = 0
+    Dim SaveMode As String = ""
+    Dim ShowInTillValue As Integer = 1
+    Dim PromotionCode As Integer = 1
+    Dim FieldsText As String = ""
+    Dim IngredientRow As Integer = 0
 
 
     Public Sub New(ByVal conexion As OleDb.OleDbConnection, ByVal disco As String, ByVal proc As String, ByVal idiomaTrad As String)

@@ -196,7 +196,7 @@ Partial Public Class frmPrincipal
         cmdBuscar.Visible = False : cmdnuevo.Visible = False : cmdmodificar.Visible = False : cmdeliminar.Visible = False
         bt_salir.Visible = False
         bt_aceptar.Visible = True : bt_cancelar.Visible = True
-        UnitName = InsertNewRegister
+        SaveMode = InsertNewRegister
         Check_mostrarcaja.ForeColor = Color.Black
         Check_mostrarcaja.Checked = True
         habilitardatos()
@@ -290,7 +290,7 @@ Partial Public Class frmPrincipal
         End If
 
 
-        If UnitName = "99" Then
+        If SaveMode = "99" Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = True
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -300,7 +300,7 @@ Partial Public Class frmPrincipal
             End If
         End If
 
-        If UnitName = InsertNewRegister Or UnitName = UpdateRegister Then
+        If SaveMode = InsertNewRegister Or SaveMode = UpdateRegister Then
             txt_precioventa.Enabled = True
             If e.KeyChar = "." Then e.KeyChar = ","c
             If Char.IsDigit(e.KeyChar) Then
@@ -324,7 +324,7 @@ Partial Public Class frmPrincipal
             txt_descripcion.Focus() : colorescajatexto() : txt_descripcion.BackColor = color_foco
         End If
 
-        If UnitName = "99" Then
+        If SaveMode = "99" Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = True
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -334,7 +334,7 @@ Partial Public Class frmPrincipal
             End If
         End If
 
-        If UnitName = InsertNewRegister Or UnitName = UpdateRegister Then
+        If SaveMode = InsertNewRegister Or SaveMode = UpdateRegister Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = False
             ElseIf Char.IsControl(e.KeyChar) Then

@@ -43,13 +43,13 @@ Partial Public Class frmPrincipal
     Private ImageName As String
     Private ColorCode As String
     Private CurrentProductCode As Integer
-    Private CategoryId As Integer
-    Private ImageFileName As String
-    Private Description As String
-    Private ItemCount As Double
-    Private LanguageCode As String
-    Private RowIndex As Integer
-    Private CurrentPath As String
+    Private ItemCode As Integer
+    Private IngredientName As String
+    Private IngredientQuantity As String
+    Private Profit As Double
+    Private IngredientCode As String
+    Private IngredientRowCount As Integer
+    Private QuantityText As String
     Private TaxRate As Double
     Private ButtonSize As Integer
     Private baseWidth As Integer
