@@ -8,11 +8,11 @@ Partial Public Class frmPrincipal
 
 
     ''' <summary>
-    ''' Enter (13) or Tab (9) moves focus to the sale price box. The focus colour is set after
+    ''' Enter or Tab moves focus to the sale price box. The focus colour is set after
     ''' colorescajatexto so it is the last colour applied.
     ''' </summary>
     Private Sub HandleCostKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_coste.KeyPress
-        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+        If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             txt_precioventa.Focus()
             colorescajatexto()
             txt_precioventa.BackColor = color_foco
@@ -27,7 +27,7 @@ Partial Public Class frmPrincipal
                 e.Handled = True
             End If
         End If
-        If SaveMode = "NuevoElaborado" Or SaveMode = "ModificarElaborado" Then
+        If SaveMode = InsertNewRegister Or SaveMode = UpdateRegister Then
             ' A typed '.' is turned into ',' before the checks below run, so the box only receives
             ' ',' as the decimal mark.
             If e.KeyChar = "." Then
@@ -54,7 +54,7 @@ Partial Public Class frmPrincipal
     ''' This handles the description box. Enter or Tab moves on to the screen position box.
     ''' </summary>
     Private Sub HandlePositionKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_descripcion.KeyPress
-        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+        If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             txt_posicionpantalla.Focus()
             colorescajatexto()
             txt_posicionpantalla.BackColor = color_foco
@@ -70,7 +70,7 @@ Partial Public Class frmPrincipal
             End If
         End If
         ' Only digits and control keys such as Backspace reach the box.
-        If SaveMode = "NuevoElaborado" Or SaveMode = "ModificarElaborado" Then
+        If SaveMode = InsertNewRegister Or SaveMode = UpdateRegister Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = False
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -106,7 +106,7 @@ Partial Public Class frmPrincipal
                 e.Handled = True
             End If
         End If
-        If SaveMode = "NuevoElaborado" Or SaveMode = "ModificarElaborado" Then
+        If SaveMode = InsertNewRegister Or SaveMode = UpdateRegister Then
             If Char.IsDigit(e.KeyChar) Then
                 e.Handled = False
             ElseIf Char.IsControl(e.KeyChar) Then
@@ -220,7 +220,7 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub UpdateIngredientPanels(sender As Object, e As EventArgs) Handles bt_cancelarcantidad.Click
-        If SaveMode = "NuevoElaborado" Then
+        If SaveMode = InsertNewRegister Then
             panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True
             bt_aceptar.Visible = True
@@ -228,7 +228,7 @@ Partial Public Class frmPrincipal
         End If
 
         ' In modify mode too, cancel closes the quantity panel.
-        If SaveMode = "ModificarElaborado" Then
+        If SaveMode = UpdateRegister Then
             panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True
             bt_aceptar.Visible = True
@@ -348,7 +348,7 @@ Partial Public Class frmPrincipal
         ' An empty quantity counts as 1.
         If IngredientQuantity = "" Then IngredientQuantity = 1
         ' In new mode a quantity of 0 just closes the panel and adds no row.
-        If IngredientQuantity = 0 And SaveMode = "NuevoElaborado" Then
+        If IngredientQuantity = 0 And SaveMode = InsertNewRegister Then
 
             panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True
@@ -399,7 +399,7 @@ Partial Public Class frmPrincipal
 
                 ' In modify mode the row just added is read back as the last row and stored
                 ' straight away.
-                If SaveMode = "ModificarElaborado" Then
+                If SaveMode = UpdateRegister Then
                     IngredientRowCount = grid_ingredientes_incluidos.RowCount
                     IngredientRow = IngredientRowCount - 1
 
@@ -418,7 +418,7 @@ Partial Public Class frmPrincipal
                     FieldsText = FieldsText + Str(pvp_producto_elaborado) + ", "
                     IngredientRow = IngredientRow + 1
 
-                    DatabaseConnection.Insert_BD_Local("Ingredientes_Producto_Elaborado", FieldsText, "", False, "")
+                    DatabaseConnection.Insert_BD_Local(tabla_compone, FieldsText, "", False, "")
                     FieldsText = ""
                 End If
             End If

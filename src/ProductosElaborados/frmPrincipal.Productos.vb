@@ -274,7 +274,7 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub OnTxtNombreKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_nombre.KeyPress
-        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+        If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             txt_coste.Focus() : colorescajatexto() : txt_coste.BackColor = color_foco
         End If
     End Sub
@@ -285,7 +285,7 @@ Partial Public Class frmPrincipal
     End Sub
     Private Sub OnTxtCosteKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_precioventa.KeyPress
 
-        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+        If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             txt_impuesto.Focus() : colorescajatexto() : txt_impuesto.BackColor = color_foco
         End If
 
@@ -320,7 +320,7 @@ Partial Public Class frmPrincipal
 
     End Sub
     Private Sub OnTxtImpuestoKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_impuesto.KeyPress
-        If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 9 Then
+        If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             txt_descripcion.Focus() : colorescajatexto() : txt_descripcion.BackColor = color_foco
         End If
 
