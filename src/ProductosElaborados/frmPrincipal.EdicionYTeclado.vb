@@ -256,7 +256,7 @@ Partial Public Class frmPrincipal
         lb_descripcionnum.Visible = False
     End Sub
 
-    Private Sub OnEmptyEventOne(sender As Object, e As EventArgs) Handles PictureBox3.Click
+    Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
 
     End Sub
 
@@ -264,7 +264,7 @@ Partial Public Class frmPrincipal
         lb_posicionpant.Visible = False
     End Sub
 
-    Private Sub OnEmptyEventTwo(sender As Object, e As EventArgs) Handles PictureBox4.Click
+    Private Sub PictureBox4_Click(sender As Object, e As EventArgs) Handles PictureBox4.Click
 
     End Sub
 
@@ -380,34 +380,34 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub OnEmptyEventThree(sender As Object, e As EventArgs) Handles PictureBox7.Click
+    Private Sub PictureBox7_Click(sender As Object, e As EventArgs) Handles PictureBox7.Click
 
     End Sub
 
-    Private Sub OnEmptyEventFour(sender As Object, e As EventArgs) Handles PictureBox5.Click
+    Private Sub PictureBox5_Click(sender As Object, e As EventArgs) Handles PictureBox5.Click
 
     End Sub
 
-    Private Sub OnEmptyEventFive(sender As Object, e As EventArgs) Handles PictureBox12.Click
+    Private Sub PictureBox12_Click(sender As Object, e As EventArgs) Handles PictureBox12.Click
 
     End Sub
-    Private Sub OnEmptyEventSix(sender As Object, e As EventArgs) Handles GroupBox2.Enter
-
-    End Sub
-
-    Private Sub OnEmptyEventSeven(sender As Object, e As EventArgs) Handles PictureBox13.Click
+    Private Sub GroupBox2_Enter(sender As Object, e As EventArgs) Handles GroupBox2.Enter
 
     End Sub
 
-    Private Sub OnEmptyEventEight(sender As Object, e As EventArgs) Handles PictureBox1.Click
+    Private Sub PictureBox13_Click(sender As Object, e As EventArgs) Handles PictureBox13.Click
 
     End Sub
 
-    Private Sub OnEmptyEventNine(sender As Object, e As EventArgs) Handles PictureBox2.Click
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
 
     End Sub
 
-    Private Sub OnEmptyEventTen(sender As Object, e As EventArgs) Handles lb_productoselaborados.Click
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
+
+    End Sub
+
+    Private Sub lb_productoselaborados_Click(sender As Object, e As EventArgs) Handles lb_productoselaborados.Click
 
     End Sub
 
@@ -536,16 +536,16 @@ Partial Public Class frmPrincipal
         conexion.Close()
     End Sub
 
-    Private Sub OnEmptyEventEleven(sender As Object, e As EventArgs) Handles Me.ResizeBegin
+    Private Sub frmPrincipal_ResizeBegin(sender As Object, e As EventArgs) Handles Me.ResizeBegin
 
     End Sub
 
-    Private Sub OnEmptyEventTwelve(sender As Object, e As EventArgs) Handles Me.ResizeEnd
+    Private Sub frmPrincipal_ResizeEnd(sender As Object, e As EventArgs) Handles Me.ResizeEnd
 
 
     End Sub
 
-    Private Sub OnEmptyEventThirteen(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub frmPrincipal_Resize(sender As Object, e As EventArgs) Handles Me.Resize
 
     End Sub
 

@@ -51,9 +51,9 @@ Partial Public Class frmPrincipal
 
 
     ''' <summary>
-    ''' This handles the description box. Enter or Tab moves on to the screen position box.
+    ''' Enter or Tab moves on to the screen position box.
     ''' </summary>
-    Private Sub HandlePositionKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_descripcion.KeyPress
+    Private Sub HandleDescriptionKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_descripcion.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             txt_posicionpantalla.Focus()
             colorescajatexto()
@@ -168,7 +168,7 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub NoOpHandlerThree(sender As Object, e As EventArgs) Handles txt_nombre.TextChanged
+    Private Sub txt_nombre_TextChanged(sender As Object, e As EventArgs) Handles txt_nombre.TextChanged
 
     End Sub
 
@@ -219,7 +219,7 @@ Partial Public Class frmPrincipal
         cargarproductos("")
     End Sub
 
-    Private Sub UpdateIngredientPanels(sender As Object, e As EventArgs) Handles bt_cancelarcantidad.Click
+    Private Sub OnCancelQuantityClick(sender As Object, e As EventArgs) Handles bt_cancelarcantidad.Click
         If SaveMode = InsertNewRegister Then
             panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True

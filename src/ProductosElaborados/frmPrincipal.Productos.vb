@@ -283,7 +283,7 @@ Partial Public Class frmPrincipal
         txt_nombre.BackColor = color_cajatexto : txt_coste.BackColor = color_cajatexto : txt_impuesto.BackColor = color_cajatexto : txt_precioventa.BackColor = color_cajatexto
         txt_descripcion.BackColor = color_cajatexto : txt_posicionpantalla.BackColor = color_cajatexto
     End Sub
-    Private Sub OnTxtCosteKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_precioventa.KeyPress
+    Private Sub OnTxtPrecioVentaKeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_precioventa.KeyPress
 
         If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Tab Then
             txt_impuesto.Focus() : colorescajatexto() : txt_impuesto.BackColor = color_foco
