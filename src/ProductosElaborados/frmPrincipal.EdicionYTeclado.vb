@@ -151,7 +151,7 @@ Partial Public Class frmPrincipal
             ' RowIndex of -1 is the header and is ignored.
             If e.ColumnIndex = grid_ingredientes_incluidos.Columns.Item(Traduccion(423)).Index Then
 
-                Dim i As Integer
+                Dim idElaborado As Integer
                 Dim mSQL As String = ""
 
 
@@ -170,9 +170,9 @@ Partial Public Class frmPrincipal
 
                 ' --- Borramos el ingrediente del combinado --- '
                 '
-                i = CInt(lb_codigoproducto.Text)
+                idElaborado = CInt(lb_codigoproducto.Text)
 
-                mSQL = "DELETE FROM tbar_combinados WHERE tbar_combinados.IdElaborados=" & i & " AND tbar_combinados.EnteroIncluido=" & selectedIngredientId & Traduccion(10054)
+                mSQL = "DELETE FROM tbar_combinados WHERE tbar_combinados.IdElaborados=" & idElaborado & " AND tbar_combinados.EnteroIncluido=" & selectedIngredientId & Traduccion(10054)
 
 
                 Dim varID As Integer = DatabaseConnection.GrabacionBD(mSQL)
@@ -283,9 +283,9 @@ Partial Public Class frmPrincipal
     End Sub
 
     Public Sub EscribirTeclado(ByVal tecla As Object)
-        Dim eKeyAscivvkeycode As Integer
-        Dim nomBoton As Button
-        Dim KeyAscini As Char
+        Dim codigoTecla As Integer
+        Dim boton As Button
+        Dim caracter As Char
 
         If Caja_Usar Is Nothing = False Then
             ' When the whole text is selected, as OnTextBoxEnter leaves it with SelectAll, the
@@ -300,17 +300,17 @@ Partial Public Class frmPrincipal
             Caja_Usar.SelectionStart = Caja_Usar.Text.Length
 
 
-            nomBoton = CType(tecla, Button)
+            boton = CType(tecla, Button)
             ' A tag longer than one character names a special key (backspace or space). Any other
             ' tag is a single character, checked against the focused box before it is written.
-            If nomBoton.Tag.Length > 1 Then
-                If nomBoton.Tag = Traduccion(2047) Then
-                    eKeyAscivvkeycode = Keys.Back
+            If boton.Tag.Length > 1 Then
+                If boton.Tag = Traduccion(2047) Then
+                    codigoTecla = Keys.Back
                 Else
-                    If nomBoton.Tag = Traduccion(1977) Then eKeyAscivvkeycode = Keys.Space
+                    If boton.Tag = Traduccion(1977) Then codigoTecla = Keys.Space
                 End If
             Else
-                KeyAscini = CChar(nomBoton.Tag)
+                caracter = CChar(boton.Tag)
 
 
                 Select Case Caja_Usar.Name
@@ -320,12 +320,12 @@ Partial Public Class frmPrincipal
                     ' the box and DecimalPlaces. Description and search go through textoSoloNumeros.
                     ' Other boxes take the character unchanged.
                     Case txt_coste.Name, txt_precioventa.Name, txt_impuesto.Name, txt_cantidad_ingrediente.Name
-                        KeyAscini = ValidationHelper.textoNumerico(CChar(nomBoton.Tag), Caja_Usar, DecimalPlaces)
+                        caracter = ValidationHelper.textoNumerico(CChar(boton.Tag), Caja_Usar, DecimalPlaces)
                     Case txt_descripcion.Name, txt_buscanombre.Name
-                        KeyAscini = ValidationHelper.textoSoloNumeros(CChar(nomBoton.Tag))
+                        caracter = ValidationHelper.textoSoloNumeros(CChar(boton.Tag))
                 End Select
 
-                eKeyAscivvkeycode = Asc(KeyAscini)
+                codigoTecla = Asc(caracter)
 
             End If
 
@@ -335,13 +335,13 @@ Partial Public Class frmPrincipal
 
                 ' Backspace removes the last character: "12.5" becomes "12.". On an empty box it
                 ' falls through to the Else branch, which excludes Back, so nothing changes.
-                If eKeyAscivvkeycode = Keys.Back And Len(Caja_Usar.Text) > 0 Then
+                If codigoTecla = Keys.Back And Len(Caja_Usar.Text) > 0 Then
                     Caja_Usar.Text = Caja_Usar.Text.Substring(0, Len(Caja_Usar.Text) - 1)
                 Else
 
-                    If eKeyAscivvkeycode <> Keys.Back And eKeyAscivvkeycode <> Keys.Enter Then
+                    If codigoTecla <> Keys.Back And codigoTecla <> Keys.Enter Then
 
-                        Caja_Usar.Text = Caja_Usar.Text & Chr(eKeyAscivvkeycode)
+                        Caja_Usar.Text = Caja_Usar.Text & Chr(codigoTecla)
                     End If
                 End If
             End If

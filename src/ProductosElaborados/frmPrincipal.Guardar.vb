@@ -13,7 +13,7 @@ Partial Public Class frmPrincipal
     Private Sub SaveProductClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt_aceptar.Click
         Dim nombre_imagen As String = ""
         Dim codzona As Integer
-        Dim codproducto As Integer
+        Dim tipoproducto As Integer
         Dim CodigoProd As Long
         Dim consulta As String = ""
 
@@ -71,19 +71,19 @@ Partial Public Class frmPrincipal
 
                     Profit = Val(txt_precioventa.Text.Replace(",", ".")) - Val(txt_coste.Text.Replace(",", "."))
 
-                    codproducto = 1
+                    tipoproducto = 1
 
                     ' The new code is the current maximum plus one. The same value keys the
                     ' product row, its ingredient rows and its family link.
                     CodigoProd = ObtenerCodigoProducto()
 
-                    Dim descr As String = ""
+                    Dim orden As String = ""
 
                     ' Each field is written as name='value', followed by a comma. Single quotes
                     ' inside typed text are doubled.
                     consulta = campocodigo & "='" & CodigoProd & "',"
                     consulta = consulta & "Nombre_boton='" & txt_nombre.Text.Replace("'", "''") & "',"
-                    consulta = consulta & "orden='" & descr & "',"
+                    consulta = consulta & "orden='" & orden & "',"
                     ' Empty cost, price, tax and position are stored as 0 here. Edit mode stores
                     ' them as empty text.
                     consulta = consulta & "Coste='" & IIf(txt_coste.Text = "", 0, txt_coste.Text.Replace("'", "''")) & "',"
@@ -92,7 +92,7 @@ Partial Public Class frmPrincipal
                     consulta = consulta & "Impuesto='" & IIf(txt_impuesto.Text = "", 0, txt_impuesto.Text.Replace("'", "''")) & "',"
                     consulta = consulta & "FichImagen='" & nombre_imagen.Replace("'", "''") & "',"
                     consulta = consulta & CampoSiEsDeEdi & "='False',"
-                    consulta = consulta & "Tipo_Producto='" & codproducto & "',"
+                    consulta = consulta & "Tipo_Producto='" & tipoproducto & "',"
                     consulta = consulta & "Posic_pantalla='" & IIf(txt_posicionpantalla.Text = "", 0, txt_posicionpantalla.Text.Replace("'", "''")) & "',"
                     consulta = consulta & "Estado=Null,"
                     consulta = consulta & "VerEnCaja='" & ShowInTillValue & "',"
@@ -202,7 +202,7 @@ Partial Public Class frmPrincipal
                 ' 4.5. Val reads only a point as the decimal mark, so a typed comma is turned into one.
                 Profit = Val(txt_precioventa.Text.Replace(",", ".")) - Val(txt_coste.Text.Replace(",", "."))
 
-                codproducto = 1
+                tipoproducto = 1
 
                 txt_nombre.Text = IIf(IsDBNull(txt_nombre.Text) = True, "", txt_nombre.Text)
                 txt_coste.Text = IIf(IsDBNull(txt_coste.Text) = True, "", txt_coste.Text)
@@ -218,7 +218,7 @@ Partial Public Class frmPrincipal
                 consulta = consulta & "Impuesto='" & txt_impuesto.Text.Replace("'", "''") & "',"
                 consulta = consulta & "FichImagen='" & nombre_imagen.Replace("'", "''") & "',"
                 consulta = consulta & CampoSiEsDeEdi & "='" & False & "',"
-                consulta = consulta & "tipo_producto='" & codproducto & "',"
+                consulta = consulta & "tipo_producto='" & tipoproducto & "',"
                 consulta = consulta & "Posic_pantalla='" & txt_posicionpantalla.Text.Replace("'", "''") & "',"
                 consulta = consulta & "VerEnCaja='" & ShowInTillValue & "',"
                 consulta = consulta & "Color_boton='" & ColorCode & "',"

@@ -327,9 +327,9 @@ Partial Public Class frmPrincipal
         If cDialog.ShowDialog() = DialogResult.OK Then
             ' ToArgb gives a signed integer, for example -65536 for opaque red. The colour is kept
             ' as that text in the button Tag and in ColorCode.
-            Dim width As String = cDialog.Color.ToArgb()
-            If width.Length > 0 Then
-                sender.Tag = width
+            Dim colorArgb As String = cDialog.Color.ToArgb()
+            If colorArgb.Length > 0 Then
+                sender.Tag = colorArgb
                 sender.BackColor = cDialog.Color
             End If
             ColorCode = Bt_color.Tag
@@ -406,8 +406,8 @@ Partial Public Class frmPrincipal
                     IngredientCode = grid_ingredientes_incluidos(0, IngredientRow).Value
 
                     QuantityText = grid_ingredientes_incluidos(2, IngredientRow).Value
-                    Dim pvp_producto_elaborado As Double
-                    pvp_producto_elaborado = CDbl(QuantityText)
+                    Dim cantidad_double As Double
+                    cantidad_double = CDbl(QuantityText)
 
 
                     ' This is a values fragment in the order product code, ingredient code,
@@ -415,7 +415,7 @@ Partial Public Class frmPrincipal
                     ' point whatever the culture, so its decimals don't split the list.
                     FieldsText = " (" + lb_codigoproducto.Text + ", "
                     FieldsText = FieldsText + IngredientCode + ", "
-                    FieldsText = FieldsText + Str(pvp_producto_elaborado) + ", "
+                    FieldsText = FieldsText + Str(cantidad_double) + ", "
                     IngredientRow = IngredientRow + 1
 
                     DatabaseConnection.Insert_BD_Local(tabla_compone, FieldsText, "", False, "")

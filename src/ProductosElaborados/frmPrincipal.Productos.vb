@@ -11,10 +11,10 @@ Partial Public Class frmPrincipal
         Dim posiciondelproducto As Integer
 
 
-        Dim Coneccion As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader(sql)
-        While Coneccion.Read
+        Dim lector As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader(sql)
+        While lector.Read
 
-            ShowInTill = CType(Coneccion(campobd_seleccionparatpv), Boolean)
+            ShowInTill = lector(campobd_seleccionparatpv)
             If ShowInTill = False Then
                 Check_mostrarcaja.Checked = False
             Else
@@ -22,29 +22,29 @@ Partial Public Class frmPrincipal
             End If
 
 
-            ZoneType = IIf(IsDBNull(Coneccion("Tipo")), TiposDeZonas.zona, Coneccion("Tipo"))
+            ZoneType = IIf(IsDBNull(lector("Tipo")), TiposDeZonas.zona, lector("Tipo"))
             If ZoneType = TiposDeZonas.zona Then
             Else
             End If
 
 
-            lb_codigoproducto.Text = Coneccion(campobd_codigo_incremento)
-            txt_nombre.Text = IIf(IsDBNull(Coneccion(campobd_nombre_incremento)), caracter_vacio, Coneccion(campobd_nombre_incremento))
-            txt_coste.Text = IIf(IsDBNull(Coneccion(campobd_coste)), caracter_vacio, Coneccion(campobd_coste))
-            txt_impuesto.Text = IIf(IsDBNull(Coneccion(campobd_impuesto)), caracter_vacio, Coneccion(campobd_impuesto))
-            txt_precioventa.Text = IIf(IsDBNull(Coneccion("PVP")), caracter_vacio, Coneccion("PVP"))
-            txt_descripcion.Text = IIf(IsDBNull(Coneccion(campobd_descripcion)), caracter_vacio, Coneccion(campobd_descripcion))
-            txt_posicionpantalla.Text = IIf(IsDBNull(Coneccion("Posicion")), caracter_vacio, Coneccion("Posicion"))
+            lb_codigoproducto.Text = lector(campobd_codigo_incremento)
+            txt_nombre.Text = IIf(IsDBNull(lector(campobd_nombre_incremento)), caracter_vacio, lector(campobd_nombre_incremento))
+            txt_coste.Text = IIf(IsDBNull(lector(campobd_coste)), caracter_vacio, lector(campobd_coste))
+            txt_impuesto.Text = IIf(IsDBNull(lector(campobd_impuesto)), caracter_vacio, lector(campobd_impuesto))
+            txt_precioventa.Text = IIf(IsDBNull(lector("PVP")), caracter_vacio, lector("PVP"))
+            txt_descripcion.Text = IIf(IsDBNull(lector(campobd_descripcion)), caracter_vacio, lector(campobd_descripcion))
+            txt_posicionpantalla.Text = IIf(IsDBNull(lector("Posicion")), caracter_vacio, lector("Posicion"))
 
-            posiciondelproducto = IIf(IsDBNull(Coneccion("IDPosicion")), 0, Coneccion("IDPosicion"))
-            ZoneType = Coneccion(campobd_Tipozona)
+            posiciondelproducto = IIf(IsDBNull(lector("IDPosicion")), 0, lector("IDPosicion"))
+            ZoneType = lector(campobd_Tipozona)
             If ZoneType = 0 Then
             End If
             If ZoneType = 1 Then
             End If
 
-            If Coneccion("Color").ToString.Length > 0 Then
-                Bt_color.BackColor = Color.FromArgb(255, Color.FromArgb(CInt(Coneccion("Color"))))
+            If lector("Color").ToString.Length > 0 Then
+                Bt_color.BackColor = Color.FromArgb(255, Color.FromArgb(CInt(lector("Color"))))
                 ColorCode = Bt_color.BackColor.ToArgb.ToString
             Else
                 Bt_color.BackColor = color_boton
@@ -53,15 +53,15 @@ Partial Public Class frmPrincipal
 
             'Imagen del producto
             QuitarImagen()
-            If Not IsDBNull(Coneccion("imagen")) Then
-                If Coneccion("imagen").ToString.Length > 0 Then
-                    If File.Exists(Application.StartupPath & carpetaimagenes & Coneccion("imagen")) Then
+            If Not IsDBNull(lector("imagen")) Then
+                If lector("imagen").ToString.Length > 0 Then
+                    If File.Exists(Application.StartupPath & carpetaimagenes & lector("imagen")) Then
                         On Error Resume Next
-                        pic_imagen.Image = Image.FromFile(Application.StartupPath & carpetaimagenes & Coneccion("imagen"))
+                        pic_imagen.Image = Image.FromFile(Application.StartupPath & carpetaimagenes & lector("imagen"))
                         On Error GoTo 0
                     End If
                 End If
-                ImageName = CStr(Coneccion("imagen"))
+                ImageName = CStr(lector("imagen"))
             Else
                 On Error Resume Next
                 On Error GoTo 0
