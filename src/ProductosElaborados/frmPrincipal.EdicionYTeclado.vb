@@ -61,7 +61,7 @@ Partial Public Class frmPrincipal
             End If
 
         Else
-            Dim rslt As MsgBoxResult = MsgBox(Traduccion(9718), MsgBoxStyle.Information, Traduccion(9801))
+            MsgBox(Traduccion(9718), MsgBoxStyle.Information, Traduccion(9801))
             resultado = True
 
             ' Establecemos el foco en la caja vacía
@@ -175,7 +175,7 @@ Partial Public Class frmPrincipal
                 mSQL = "DELETE FROM tbar_combinados WHERE tbar_combinados.IdElaborados=" & idElaborado & " AND tbar_combinados.EnteroIncluido=" & selectedIngredientId & Traduccion(10054)
 
 
-                Dim varID As Integer = DatabaseConnection.GrabacionBD(mSQL)
+                DatabaseConnection.GrabacionBD(mSQL)
 
                 ' Borramos la fila actual
                 '
@@ -195,18 +195,15 @@ Partial Public Class frmPrincipal
     Private Sub DeleteProduct(sender As Object, e As EventArgs) Handles cmdeliminar.Click
         Dim mSQL As String
         Dim respuesta As String
-        Dim resp As Boolean
         mSQL = ""
-        Dim Cuantos As String = ""
 
         productCode = CInt(lb_codigoproducto.Text)
         If productCode <> 1 Then
-            resp = True
             mSQL &= Traduccion(9508) & -1 & Traduccion(8783)
 
             respuesta = MsgBox(Traduccion(10059) + txt_nombre.Text + Traduccion(10134), MsgBoxStyle.OkCancel)
             If respuesta = MsgBoxResult.Ok Then
-                Dim lID As Integer = DatabaseConnection.Update_BD_Local(Traduccion(5089), mSQL, "", False, Traduccion(9523) & productCode, False, "", "", "", -1)
+                DatabaseConnection.Update_BD_Local(Traduccion(5089), mSQL, "", False, Traduccion(9523) & productCode, False, "", "", "", -1)
             End If
 
             ' The initial screen is restored whether or not the user confirmed.

@@ -104,7 +104,7 @@ Partial Public Class frmPrincipal
         adapter.SelectCommand.Parameters.AddWithValue("@texto", texto)
         Dim Dataset = New DataSet()
 
-        Dim items As Integer = adapter.Fill(Dataset, "Datos")
+        adapter.Fill(Dataset, "Datos")
         grid_productosventa.DataSource = Dataset.Tables("Datos")
 
         grid_productosventa.Columns.Item(0).Visible = False
@@ -132,7 +132,7 @@ Partial Public Class frmPrincipal
         Dim adapter = New OleDbDataAdapter(sql, PrimaryConnection)
         adapter.SelectCommand.Parameters.AddWithValue("@texto", texto)
         Dim Dataset = New DataSet()
-        Dim items As Integer = adapter.Fill(Dataset, "Datos")
+        adapter.Fill(Dataset, "Datos")
 
         grid_ingredientes.DataSource = Dataset.Tables("Datos")
 
