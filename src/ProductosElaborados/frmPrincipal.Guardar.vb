@@ -27,20 +27,17 @@ Partial Public Class frmPrincipal
                 If ValidateInput() = False Then
 
                     If pic_imagen.Tag <> "" Then
-                        If pic_imagen.Tag <> "" Then
 
-                            ' Errors while copying the image are ignored. The bare file name is
-                            ' set before the copy, so FichImagen still gets it if FileCopy fails.
-                            ' On Error GoTo 0 turns normal error raising back on.
-                            On Error Resume Next
+                        ' Errors while copying the image are ignored. The bare file name is
+                        ' set before the copy, so FichImagen still gets it if FileCopy fails.
+                        ' On Error GoTo 0 turns normal error raising back on.
+                        On Error Resume Next
 
-                            rutaimagen = pic_imagen.Tag
-                            nombre_imagen = Path.GetFileName(rutaimagen)
-                            FileCopy(rutaimagen, Application.StartupPath & carpeta_imagenesproductos & nombre_imagen)
+                        rutaimagen = pic_imagen.Tag
+                        nombre_imagen = Path.GetFileName(rutaimagen)
+                        FileCopy(rutaimagen, Application.StartupPath & carpeta_imagenesproductos & nombre_imagen)
 
-                            On Error GoTo 0
-
-                        End If
+                        On Error GoTo 0
 
                     Else
                         On Error Resume Next
@@ -164,17 +161,14 @@ Partial Public Class frmPrincipal
                 ' rows stored for this product are left as they are.
                 ItemCode = CInt(lb_codigoproducto.Text)
                 If pic_imagen.Tag <> "" Then
-                    If pic_imagen.Tag <> "" Then
 
-                        On Error Resume Next
+                    On Error Resume Next
 
-                        rutaimagen = pic_imagen.Tag
-                        nombre_imagen = Path.GetFileName(rutaimagen)
-                        FileCopy(rutaimagen, Application.StartupPath & carpeta_imagenesproductos & nombre_imagen)
+                    rutaimagen = pic_imagen.Tag
+                    nombre_imagen = Path.GetFileName(rutaimagen)
+                    FileCopy(rutaimagen, Application.StartupPath & carpeta_imagenesproductos & nombre_imagen)
 
-                        On Error GoTo 0
-
-                    End If
+                    On Error GoTo 0
 
                 Else
                     On Error Resume Next
