@@ -492,12 +492,8 @@ Partial Public Class frmPrincipal
                     If PrimaryConnection IsNot Nothing Then PrimaryConnection.Close()
                     PrimaryConnection = New OleDbConnection(cadenaConexion)
                     ' If Open fails, PrimaryConnection still holds the new unopened connection, and
-                    ' the same message as below tells why.
-                    Try
-                        PrimaryConnection.Open()
-                    Catch exApertura As Exception
-                        MessageBox.Show(Traduccion(1100) & exApertura.Message)
-                    End Try
+                    ' the message below tells why.
+                    PrimaryConnection.Open()
                 End If
             Catch ex As Exception
                 MessageBox.Show(Traduccion(1100) & ex.Message)
