@@ -220,19 +220,10 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub OnCancelQuantityClick(sender As Object, e As EventArgs) Handles bt_cancelarcantidad.Click
-        If SaveMode = InsertNewRegister Then
+        If SaveMode = InsertNewRegister Or SaveMode = UpdateRegister Then
             panel_cantidad_ingrediente.Visible = False
             bt_cancelar.Visible = True
             bt_aceptar.Visible = True
-
-        End If
-
-        ' In modify mode too, cancel closes the quantity panel.
-        If SaveMode = UpdateRegister Then
-            panel_cantidad_ingrediente.Visible = False
-            bt_cancelar.Visible = True
-            bt_aceptar.Visible = True
-
 
         End If
     End Sub
