@@ -19,11 +19,11 @@ Namespace My
     End Class
 End Namespace
 
-Namespace App
+Namespace My
     
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-    Friend Module SettingsAccess
+    Friend Module MySettingsProperty
         
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
         Friend ReadOnly Property Settings() As Global.My.MySettings
