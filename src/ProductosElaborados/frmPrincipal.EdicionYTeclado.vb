@@ -190,20 +190,20 @@ Partial Public Class frmPrincipal
 
     ''' <summary>
     ''' Product code 1 can never be removed. Other products are not deleted: an update writes -1
-    ''' into the record selected by productCode.
+    ''' into the record selected by ProductCode.
     ''' </summary>
     Private Sub DeleteProduct(sender As Object, e As EventArgs) Handles cmdeliminar.Click
         Dim mSQL As String
         Dim respuesta As String
         mSQL = ""
 
-        productCode = CInt(lb_codigoproducto.Text)
-        If productCode <> 1 Then
+        ProductCode = CInt(lb_codigoproducto.Text)
+        If ProductCode <> 1 Then
             mSQL &= Traduccion(9508) & -1 & Traduccion(8783)
 
             respuesta = MsgBox(Traduccion(10059) + txt_nombre.Text + Traduccion(10134), MsgBoxStyle.OkCancel)
             If respuesta = MsgBoxResult.Ok Then
-                DatabaseConnection.Update_BD_Local(Traduccion(5089), mSQL, "", False, Traduccion(9523) & productCode, False, "", "", "", -1)
+                DatabaseConnection.Update_BD_Local(Traduccion(5089), mSQL, "", False, Traduccion(9523) & ProductCode, False, "", "", "", -1)
             End If
 
             ' The initial screen is restored whether or not the user confirmed.

@@ -117,7 +117,7 @@ Partial Public Class frmPrincipal
     Private Shared formInstance As frmPrincipal
 
     'Required by the Windows Form Designer
-    Private Components As System.ComponentModel.IContainer
+    Private components As System.ComponentModel.IContainer
 
     Friend WithEvents Button33 As System.Windows.Forms.Button
     Friend WithEvents bt_ce As System.Windows.Forms.Button
