@@ -30,7 +30,6 @@ Partial Public Class frmPrincipal
 
                         ' Errors while copying the image are ignored. The bare file name is
                         ' set before the copy, so FichImagen still gets it if FileCopy fails.
-                        ' On Error GoTo 0 turns normal error raising back on.
                         On Error Resume Next
 
                         rutaimagen = pic_imagen.Tag

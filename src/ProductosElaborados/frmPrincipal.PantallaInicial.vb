@@ -73,8 +73,7 @@ Partial Public Class frmPrincipal
         Dim sql As String = ""
         Dim r As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader(sql)
 
-        ' With no row or a null value, 2 decimals are used. IIf evaluates both branches before
-        ' choosing.
+        ' With no row or a null value, 2 decimals are used.
         If (r.Read) Then decimales = CInt(IIf(IsDBNull(r.Item("")), 2, r.Item("")))
 
         r.Close()

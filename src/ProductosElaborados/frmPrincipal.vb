@@ -7,10 +7,6 @@ Partial Public Class frmPrincipal
 
     Private DatabaseConnection As UtilidadesNet.ConexionNet
 
-    ''' <summary>
-    ''' This holds only spaces. Any test against it must use the untrimmed text, because trimming
-    ''' either side gives an empty string and the comparison then means something else.
-    ''' </summary>
     Private Const PlaceholderText As String = "                                                                                                                        "
 
     Public i_F As Integer
@@ -31,10 +27,6 @@ Partial Public Class frmPrincipal
     Private IsValid As Boolean
     Private FamilyId As Integer
     Private ProductId As Integer
-    ''' <summary>
-    ''' Shadows hides the inherited Control.ProductName for code in this class, so ProductName here
-    ''' means this field and not the assembly's product name. It starts as Nothing until assigned.
-    ''' </summary>
     Private Shadows ProductName As String
     Private IngredientFilter As String
     Private SearchText As String
@@ -56,10 +48,6 @@ Partial Public Class frmPrincipal
     Private baseHeight As Integer
     Private selectedIngredientId As String
 
-    ''' <summary>
-    ''' These are WithEvents, so assigning a new panel object moves any Handles-clause handlers to
-    ''' it. Setting the field to Nothing detaches them.
-    ''' </summary>
     Friend WithEvents objPanel_Familias As PanelTactil2017.ObjetoPanel
     Friend WithEvents objPanel_productos As PanelTactil2017.ObjetoPanel
 
@@ -76,10 +64,6 @@ Partial Public Class frmPrincipal
 
     Private Disk As String
     Private Processor As String
-    ''' <summary>
-    ''' Double stores binary fractions, so a price such as 1.10 is held approximately. Round before
-    ''' comparing two amounts or turning one into text.
-    ''' </summary>
     Private BasePrice As Double
     Private SalePrice As Double
     Private LanguageName As String
@@ -88,18 +72,9 @@ Partial Public Class frmPrincipal
 
     Private LanguageHelper As UtilidadesNet.IdiomasNet
 
-    ''' <summary>
-    ''' Shadows hides the shared Control.DefaultBackColor and DefaultForeColor. Inside this class
-    ''' these names mean the instance fields, which hold Color.Empty until assigned, not the system
-    ''' defaults.
-    ''' </summary>
     Private Shadows DefaultBackColor As Color
     Private Shadows DefaultForeColor As Color
 
-    ''' <summary>
-    ''' Color is a structure, so reading one of these public fields gives a copy. Each one holds
-    ''' Color.Empty until something assigns it.
-    ''' </summary>
     Public color_padre As Color
     Public color_resalto As Color
     Public color_boton As Color
@@ -110,10 +85,6 @@ Partial Public Class frmPrincipal
     Public color_foco As Color
     Public color_linea As Color
 
-    ''' <summary>
-    ''' This is Shared, so every frmPrincipal in the process sees the same reference. A second form
-    ''' gets no slot of its own, and whichever form writes last wins.
-    ''' </summary>
     Private Shared formInstance As frmPrincipal
 
     'Required by the Windows Form Designer
