@@ -398,7 +398,7 @@ Partial Public Class frmPrincipal
         consulta1 = "SELECT ingredientes.nombre, detalles_productos.cod_ingrediente, detalles_productos.cantidad " _
                     & "FROM detalles_productos " _
                     & "INNER JOIN ingredientes ON ingredientes.cod_ingrediente = detalles_productos.cod_ingrediente " _
-                    & " WHERE detalles_productos.cod_elaborado = " & CStr(CurrentProductCode) & " ORDER BY ingredientes.nombre;"
+                    & " WHERE detalles_productos.cod_elaborado = " & CurrentProductCode & " ORDER BY ingredientes.nombre;"
 
 
         Dim rs As DataTableReader = DatabaseConnection.ConsultaBD_DataTableReader(consulta1)
